@@ -1,0 +1,60 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents VTrackBar18 As VIBlend.WinForms.Controls.vTrackBar
+    Friend WithEvents VTrackBar19 As VIBlend.WinForms.Controls.vTrackBar
+    Friend WithEvents GroupBox21 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button99 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox22 As System.Windows.Forms.GroupBox
+    Protected Friend WithEvents VCheckBox7 As VIBlend.WinForms.Controls.vCheckBox
+    Friend WithEvents Button53 As System.Windows.Forms.Button
+    Friend WithEvents Button54 As System.Windows.Forms.Button
+    Friend WithEvents Button55 As System.Windows.Forms.Button
+    Friend WithEvents Button56 As System.Windows.Forms.Button
+    Friend WithEvents Button57 As System.Windows.Forms.Button
+    Friend WithEvents RichTextBox1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents VGroupBox2 As VIBlend.WinForms.Controls.vGroupBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox25 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button34 As System.Windows.Forms.Button
+    Friend WithEvents Button24 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox5 As System.Windows.Forms.CheckBox
+    Friend WithEvents RichTextBox2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents Database1DataSet As DrasaRex.Database1DataSet
+    Friend WithEvents Database1DataSetBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Chart2 As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents Button28 As System.Windows.Forms.Button
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents VProgressBar1 As VIBlend.WinForms.Controls.vCircularProgressBar
+    Friend WithEvents Chart3 As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents Label89 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents VProgressBar2 As VIBlend.WinForms.Controls.vProgressBar
+    Friend WithEvents GroupBox28 As GroupBox
+    Friend WithEvents GroupBox26 As GroupBox
+    Friend WithEvents Button63 As System.Windows.Forms.Button
+    Friend WithEvents NotifyIcon1 As System.Windows.Forms.NotifyIcon
+    Friend WithEvents Chart4 As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents CheckBox17 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox16 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox15 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox14 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox13 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox12 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox11 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox10 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button60 As System.Windows.Forms.Button
+    Friend WithEvents VButton1 As VIBlend.WinForms.Controls.vButton
+    Friend WithEvents ToolStripStatusLabel3 As ToolStripStatusLabel
+    Friend WithEvents Label71 As Label
+    Friend WithEvents PictureBox5 As PictureBox
+    Friend WithEvents Label94 As Label
+    Friend WithEvents Label93 As Label
+    Friend WithEvents DateTimePicker13 As DateTimePicker
+    Friend WithEvents DateTimePicker12 As DateTimePicker
+    Friend WithEvents PictureBox14 As PictureBox
+End Class

@@ -3,12 +3,13 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Replaces the designer texts with the ones in polish.ini, which must sit in the application
-    ''' folder. It has to run after InitializeComponent, because every control is used directly and
-    ''' would still be Nothing before that.
+    ''' Replaces the designer texts with the ones in polish.ini (or the language file named by
+    ''' iniName), which must sit in the application folder. It has to run after
+    ''' InitializeComponent, because every control is used directly and would still be Nothing
+    ''' before that.
     ''' </summary>
-    Private Sub polish()
-        Dim polishIni As New IniFile(My.Application.Info.DirectoryPath & "\polish.ini")
+    Private Sub polish(Optional ByVal iniName As String = "polish.ini")
+        Dim polishIni As New IniFile(My.Application.Info.DirectoryPath & "\" & iniName)
         Dim polishstr As String
 
         ' Every lookup uses the "Language" section. Key names must appear in the file with the
@@ -687,6 +688,13 @@ Partial Public Class Form1
         Label165.Text = polishstr
         polishstr = polishIni.GetString("Language", "stirhand", "no data")
         Button135.Text = polishstr
+    End Sub
+
+    ''' <summary>
+    ''' The French captions: the same texts as polish() sets, read from french.ini.
+    ''' </summary>
+    Private Sub french()
+        polish("french.ini")
     End Sub
     ''' <summary>
     ''' Opens SerialPort1 on the port named in ComboBox1 and unlocks the controls that need a link.

@@ -1,11 +1,21 @@
 #!/usr/bin/env bash
-# Builds the program and starts it under Mono (under Xvfb when there is no display).
+# Builds the program, starts the doser stand-in behind a pseudo-terminal and then the program
+# under Mono (under Xvfb when there is no display). Type the port path it prints into the COM
+# port box and press Connect.
 set -e
 cd "$(dirname "$0")"
 dotnet build src/DrasaRex.vbproj -v q -nologo
+bash stubs/doser.sh --build
+export DOSER_PORT="${DOSER_PORT:-${TMPDIR:-/tmp}/doser-pty}"
+bash stubs/doser.sh > /dev/null &
+doser=$!
+trap 'kill $doser 2>/dev/null' EXIT
+echo "Doser stand-in on $DOSER_PORT"
 export MONO_IOMAP=all
+export PATH="$PWD/stubs:$PATH"
+export LD_PRELOAD="$PWD/stubs/bin/ptyshim.so"
 if [ -n "$DISPLAY" ]; then
-    exec mono src/bin/Debug/net48/DrasaRex.exe
+    mono src/bin/Debug/net48/DrasaRex.exe
 else
-    exec xvfb-run -a mono src/bin/Debug/net48/DrasaRex.exe
+    xvfb-run -a mono src/bin/Debug/net48/DrasaRex.exe
 fi

@@ -18,7 +18,7 @@ Partial Public Class Form1
         Threading.Thread.Sleep(time)
     End Sub
 
-    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         ' Any failure shows its message and skips the remaining writes. The handler never sets
         ' e.Cancel, so the form still closes.
         On Error GoTo bledy
@@ -82,7 +82,7 @@ bledy:
 
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Licensing.LicenseContent = "YOUR_VIBLEND_LICENSE_KEY"
         Me.SetStyle(ControlStyles.DoubleBuffer, True)
         Me.Timer1.Enabled = True
@@ -256,15 +256,15 @@ bledy:
 
 #Region "menustrip items event handlers "
 
-    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         Me.Close()
     End Sub
 
-    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         firmware.Show()
     End Sub
 
-    Private Sub TechnicalSupportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TechnicalSupportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TechnicalSupportToolStripMenuItem.Click
         Dim ffff As New Process()
         With ffff
             ' Starting a URL opens it in the default browser through the shell.

@@ -77,7 +77,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         Timer1.Interval = 1000 '1 sec
         ' With CheckBox4 checked, the pickers keep the user's date and time, so Button5 sends
@@ -213,7 +213,7 @@ err:    MsgBox(Err.Description)
         statusrx()
     End Sub
 
-    Private Sub PołożeniePlikuiniToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PołożeniePlikuiniToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PołożeniePlikuiniToolStripMenuItem.Click
         MsgBox(My.Application.Info.DirectoryPath + "\MIREREX.ini")
     End Sub
 
@@ -487,7 +487,7 @@ err:    MsgBox(Err.Description)
 
 
 
-    Private Sub RTB1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RTB1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RTB1.TextChanged
         scrolldown()
     End Sub
 

@@ -805,13 +805,12 @@ Partial Public Class Form1
     Public dgv1enable As Boolean
 
     ''' <summary>
-    ''' These arrays are declared without a size, so each is Nothing until assigned. Reading Length
-    ''' or indexing before then throws NullReferenceException. The declarations impose no common
-    ''' length.
+    ''' Indexed from 1, as Form1_Load fills them: days 1 to 31, slots 1 to 40. Element 0 is not
+    ''' used.
     ''' </summary>
-    Public monthday As Integer()
-    Public timeofday As Integer()
-    Public levelofday As Integer()
+    Public monthday(31) As Integer
+    Public timeofday(40) As Integer
+    Public levelofday(40) As Integer
 
 
     ''' <summary>

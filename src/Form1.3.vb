@@ -36,7 +36,7 @@ Partial Public Class Form1
         Dim var2, var3 As String
         Dim tmp_value, tmp_value2, fanspeed, channel As Integer
         'Custom-Dim
-        If stringload = 1 Then
+        If Val(stringload) = 1 Then
             Dim file2 As New IniFile(My.Application.Info.DirectoryPath & "\custom.ini")
             readstring = file2.GetString("Info", "Attemptingtoconnect", "no data")
             RTB1.Text = RTB1.Text & readstring & Chr(13)

@@ -530,7 +530,7 @@ err:
 
     End Sub
 
-    Private Sub Button49_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button49_Click(sender As System.Object, e As System.EventArgs) Handles Button49.Click
         RTB1.Text = RTB1.Text & "Attempting to connect Kore 5th Doser" & vbCr
         RTB1.Refresh()
         connect()

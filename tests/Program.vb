@@ -21,6 +21,30 @@ Friend Module Program
         Return form
     End Function
 
+    ''' <summary>Starts Form1 and connects it to the stand-in with Connect, as the user does.</summary>
+    Friend Function Connect(ByVal doser As DoserStandIn) As Form1
+        Dim form As Form1 = StartForm()
+        form.ComboBox1.Text = doser.Port
+        Click(form.Button2)
+        Return form
+    End Function
+
+    ''' <summary>Brings the tab that holds the control to the front, then clicks it.</summary>
+    Friend Sub Click(ByVal button As Control)
+        Dim parent As Control = button.Parent
+        Do Until parent Is Nothing OrElse TypeOf parent Is TabPage
+            parent = parent.Parent
+        Loop
+        If parent IsNot Nothing Then CType(parent.Parent, TabControl).SelectedTab = CType(parent, TabPage)
+        Pump()
+        If TypeOf button Is Button Then
+            CType(button, Button).PerformClick()
+        Else
+            button.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(button, {EventArgs.Empty})
+        End If
+        Pump()
+    End Sub
+
     ''' <summary>Lets timers and queued messages run for the given time.</summary>
     Friend Sub Pump(Optional ByVal milliseconds As Integer = 50)
         Dim until As Date = Now.AddMilliseconds(milliseconds)

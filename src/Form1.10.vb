@@ -175,4 +175,12 @@ Partial Public Class Form1
         kanal4()
     End Sub
 
+    Private Sub DateTimePicker13_ValueChanged(sender As Object, e As EventArgs) Handles DateTimePicker13.ValueChanged
+        kanal4()
+    End Sub
+
+    Private Sub DateTimePicker12_ValueChanged(sender As Object, e As EventArgs) Handles DateTimePicker12.ValueChanged
+
+    End Sub
+
 End Class

@@ -389,7 +389,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub Timer4_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer4_Tick(sender As Object, e As EventArgs) Handles Timer4.Tick
         ' The first tick after a reset zeroes m_seconds. Button38_Click_1 sets state_timer4 back
         ' to 0.
         If Me.state_timer4 = 0 Then 'przy pierwszym uruchomieniu:
@@ -415,12 +415,15 @@ Partial Public Class Form1
         write("#2" & vbCr & 1676 & vbCr & ComboBox13.SelectedIndex & vbCr)
 
         write("#108" & vbCr)
+        Timer4.Start()
 
 
     End Sub
 
-    Private Sub Button38_Click_1(sender As Object, e As EventArgs)
+    Private Sub Button38_Click_1(sender As Object, e As EventArgs) Handles Button38.Click
         Dim b As String
+
+        Timer4.Stop()
 
         If ComboBox14.SelectedIndex = 0 Then
             ' Flow in ml per minute, from the calibration volume and the elapsed seconds in

@@ -17,7 +17,7 @@ Partial Public Class Form1
     ''' 926, each written as 1 or 0 from its checkbox. Button102 reads the same addresses back into
     ''' the same checkboxes, so if an address moves here it must move there too.
     ''' </summary>
-    Private Sub Button93_Click(sender As Object, e As EventArgs)
+    Private Sub Button93_Click(sender As Object, e As EventArgs) Handles Button93.Click
         ' Register 1660 is set to 1 before the schedule writes and back to 0 after them; keep
         ' every flag write between those two.
         write("#2" & vbCr & 1660 & vbCr & 1 & vbCr)
@@ -59,7 +59,7 @@ Partial Public Class Form1
     ''' Saves pump 5's schedule with the pump 4 layout shifted by 20: flags at 880 to 892 and the
     ''' extra one at 928 instead of 926. Button103 loads these addresses into the same checkboxes.
     ''' </summary>
-    Private Sub Button94_Click(sender As Object, e As EventArgs)
+    Private Sub Button94_Click(sender As Object, e As EventArgs) Handles Button94.Click
         write("#2" & vbCr & 1660 & vbCr & 1 & vbCr)
         pause(5)
         If CheckBox94.Checked = True Then write("#2" & vbCr & 880 & vbCr & 1 & vbCr)
@@ -98,7 +98,7 @@ Partial Public Class Form1
     ''' pump and extra flag 920 + 2 per pump, e.g. pump 4 gives 860 and 926. Unlike Button103, these
     ''' reads are not placed between writes to register 1660.
     ''' </summary>
-    Private Sub Button98_Click(sender As Object, e As EventArgs)
+    Private Sub Button98_Click(sender As Object, e As EventArgs) Handles Button98.Click
         Dim relay0, relay1, relay2, relay3, relay4, relay5, relay6 As Byte
         Dim mask6 As Byte
 
@@ -184,7 +184,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Sends #13, then reads rx once after pause(200) and appends it to the log as raw text.
     ''' </summary>
-    Private Sub Button104_Click(sender As Object, e As EventArgs)
+    Private Sub Button104_Click(sender As Object, e As EventArgs) Handles Button104.Click
         Dim readeeprom As String
 
         write("#13" & vbCr)
@@ -198,7 +198,7 @@ Partial Public Class Form1
     ''' and sends the name with command #(8 + i), e.g. index 3 gives register 86 and #11. With no
     ''' selection (index -1) or an index above 4, nothing is written or shown.
     ''' </summary>
-    Private Sub Button105_Click(sender As Object, e As EventArgs)
+    Private Sub Button105_Click(sender As Object, e As EventArgs) Handles Button105.Click
         Select Case ComboBox40.SelectedIndex
             Case 0
                 CheckBox6.Name = TextBox12.Text
@@ -338,7 +338,7 @@ Partial Public Class Form1
     ''' Loads pump 5's schedule from the addresses Button94 saves to. Like the saves, this load sets
     ''' register 1660 to 1 before the reads and back to 0 after them.
     ''' </summary>
-    Private Sub Button103_Click(sender As Object, e As EventArgs)
+    Private Sub Button103_Click(sender As Object, e As EventArgs) Handles Button103.Click
         Dim relay8OnH, relay9OnH, relay14OnH, relay15OnH, relay13OnH, relay12OnH, relay10OnH, relay11OnH As Byte
         write("#2" & vbCr & 1660 & vbCr & 1 & vbCr)
         pause(5)
@@ -441,7 +441,7 @@ Partial Public Class Form1
     ''' Loads 820 to 832 and 922 into their checkboxes, the block after 800 in the 20-address
     ''' spacing.
     ''' </summary>
-    Private Sub Button100_Click(sender As Object, e As EventArgs)
+    Private Sub Button100_Click(sender As Object, e As EventArgs) Handles Button100.Click
         Dim relay0, relay1, relay2, relay3, relay4, relay5, relay6 As Byte
         Dim mask6 As Byte
 
@@ -535,7 +535,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Loads 840 to 852 and 924, the next block in the same spacing.
     ''' </summary>
-    Private Sub Button101_Click(sender As Object, e As EventArgs)
+    Private Sub Button101_Click(sender As Object, e As EventArgs) Handles Button101.Click
         Dim relay0, relay1, relay2, relay3, relay4, relay5, relay6 As Byte
         Dim mask6 As Byte
 
@@ -634,7 +634,7 @@ Partial Public Class Form1
     ''' Loads pump 4's schedule from the addresses Button93 saves to, mapping each address back to
     ''' the checkbox it was written from.
     ''' </summary>
-    Private Sub Button102_Click(sender As Object, e As EventArgs)
+    Private Sub Button102_Click(sender As Object, e As EventArgs) Handles Button102.Click
         Dim relay0, relay1, relay2, relay3, relay4, relay5, relay6 As Byte
         Dim mask6 As Byte
 

@@ -293,8 +293,8 @@ Partial Public Class Form1
             write("#1" & vbCr & "160" & vbCr)
             intValue = Val(rx)
             ' Raw values map to list positions out of numeric order. The values 1, 2, 4, 6, 12, 24
-            ' and 5 give indexes 0 to 6, and 144 gives index 7 on ComboBox8 only. A value not
-            ' listed leaves the current selection unchanged.
+            ' and 5 give indexes 0 to 6, 144 gives index 7 on ComboBox8 only, and 11 the last
+            ' index. A value not listed leaves the current selection unchanged.
             Select Case intValue
                 Case 1
                     ComboBox8.SelectedIndex = 0
@@ -312,6 +312,8 @@ Partial Public Class Form1
                     ComboBox8.SelectedIndex = 6
                 Case 144
                     ComboBox8.SelectedIndex = 7
+                Case 11
+                    ComboBox8.SelectedIndex = 8
             End Select
             ComboBox8.Update()
             write("#1" & vbCr & "162" & vbCr)
@@ -331,6 +333,8 @@ Partial Public Class Form1
                     ComboBox9.SelectedIndex = 5
                 Case 5
                     ComboBox9.SelectedIndex = 6
+                Case 11
+                    ComboBox9.SelectedIndex = 7
             End Select
             ComboBox9.Update()
             write("#1" & vbCr & "164" & vbCr)
@@ -350,6 +354,8 @@ Partial Public Class Form1
                     ComboBox10.SelectedIndex = 5
                 Case 5
                     ComboBox10.SelectedIndex = 6
+                Case 11
+                    ComboBox10.SelectedIndex = 7
             End Select
             ComboBox10.Update()
             write("#1" & vbCr & "166" & vbCr)
@@ -369,6 +375,8 @@ Partial Public Class Form1
                     ComboBox11.SelectedIndex = 5
                 Case 5
                     ComboBox11.SelectedIndex = 6
+                Case 11
+                    ComboBox11.SelectedIndex = 7
             End Select
             ComboBox11.Update()
             write("#1" & vbCr & "168" & vbCr)
@@ -388,6 +396,8 @@ Partial Public Class Form1
                     ComboBox12.SelectedIndex = 5
                 Case 5
                     ComboBox12.SelectedIndex = 6
+                Case 11
+                    ComboBox12.SelectedIndex = 7
             End Select
             ComboBox12.Update()
             ' The start times sit at addresses 200 to 400, spaced 50 apart, one per channel. Each

@@ -201,7 +201,7 @@ Public Class Device
             Case 90, 94 : Return 400
             Case 128, 540, 898, 1756 : Return 10
             Case 126 : Return 50
-            Case 1650 : Return 1
+            Case 1650 : Return 0
             Case 1040 : Return 12
             Case 1042 : Return 30
             Case Else : Return 0

@@ -216,13 +216,13 @@ bledy:
         ' Customlan, index 2 selects French, and any other index keeps the default texts.
         If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\language.ini") Then
             Label164.Text = value
-            ' The string is converted implicitly to an index, so the stored value must be numeric
-            ' text.
-            ComboBox44.SelectedIndex = value
             langvalue = value
             If value = 1 Then Customlan = 1
             If value = 1 Then polish()
             If value = 2 Then french()
+            ' Set after the language call, which rebuilds the list. The string is converted
+            ' implicitly to an index, so the stored value must be numeric text.
+            ComboBox44.SelectedIndex = value
         End If
 
 

@@ -655,13 +655,16 @@ Partial Public Class Form1
         Button134.Text = polishstr
 
 
-        ' Language1 is index 0 and Language2 is index 1. The texts come from this file, but the
-        ' order is fixed by the code.
+        ' Language1 is index 0, Language2 index 1 and Language3 index 2. The texts come from this
+        ' file, but the order is fixed by the code.
+        ComboBox44.Items.RemoveAt(0)
         ComboBox44.Items.RemoveAt(0)
         ComboBox44.Items.RemoveAt(0)
         polishstr = polishIni.GetString("Language", "Language1", "no data")
         ComboBox44.Items.Add(polishstr)
         polishstr = polishIni.GetString("Language", "Language2", "no data")
+        ComboBox44.Items.Add(polishstr)
+        polishstr = polishIni.GetString("Language", "Language3", "no data")
         ComboBox44.Items.Add(polishstr)
 
         ' Atomode1 is index 0 and Atomode2 is index 1.

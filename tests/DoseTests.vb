@@ -1,11 +1,5 @@
 Public Class DoseTests
-    Implements IDisposable
-
-    Private ReadOnly doser As New DoserStandIn()
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        doser.Dispose()
-    End Sub
+    Inherits WithDoser
 
     <Fact>
     Public Sub SaveThenReadReturnsTheDoseSettings()

@@ -48,3 +48,15 @@ Public Class DoserStandIn
     End Sub
 
 End Class
+
+''' <summary>Test classes that talk to the doser inherit this: each test gets a stand-in of its own.</summary>
+Public MustInherit Class WithDoser
+    Implements IDisposable
+
+    Protected ReadOnly doser As New DoserStandIn()
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        doser.Dispose()
+    End Sub
+
+End Class

@@ -1,13 +1,7 @@
 Imports System.IO
 
 Public Class LanguageTests
-    Implements IDisposable
-
-    Private ReadOnly doser As New DoserStandIn()
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        doser.Dispose()
-    End Sub
+    Inherits WithDoser
 
     Private Shared Function Text(ByVal file As String, ByVal section As String, ByVal key As String) As String
         Dim value As String = New IniFile(Path.Combine(AppFolder, file)).GetString(section, key, "")

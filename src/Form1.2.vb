@@ -267,8 +267,10 @@ bledy:
     Private Sub TechnicalSupportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TechnicalSupportToolStripMenuItem.Click
         Dim ffff As New Process()
         With ffff
-            ' Starting a URL opens it in the default browser through the shell.
-            .StartInfo.FileName = "http://www.ledvendor.example/"
+            ' Mono does not hand a URL to the desktop's opener by itself, so the shell's opener is
+            ' started with the address, which shows it in the default browser.
+            .StartInfo.FileName = "xdg-open"
+            .StartInfo.Arguments = "http://www.ledvendor.example/"
             .Start()
         End With
     End Sub

@@ -488,8 +488,6 @@ err:    MsgBox(Err.Description)
 
 
     Private Sub RTB1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RTB1.TextChanged
-        ' Mono's text boxes end a line only at LF, so the log's CR line ends are turned into LF.
-        If RTB1.Text.Contains(vbCr) Then RTB1.Text = RTB1.Text.Replace(vbCrLf, vbLf).Replace(vbCr, vbLf)
         scrolldown()
     End Sub
 

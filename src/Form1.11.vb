@@ -474,8 +474,8 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button11_Click_1(sender As Object, e As EventArgs)
-
+    Private Sub Button11_Click_1(sender As Object, e As EventArgs) Handles Button11.Click
+        read_alarms()
     End Sub
 
     Private Sub Label34_Click(sender As Object, e As EventArgs) Handles Label34.Click

@@ -387,7 +387,7 @@ errorhandler:
 
         Dim interval5 As System.TimeSpan = datende5.Subtract(origin5.AddDays(-1))
         result = interval5.Days
-        If CheckBox24.Enabled = True Then
+        If CheckBox25.Enabled = True Then
             write("#2" & vbCr & 2208 & vbCr & result & vbCr)
         End If
 

@@ -69,7 +69,7 @@ Partial Public Class Form1
             RTB1.Text = RTB1.Text & "Memory backup encoding. Please wait.." & vbCr
         End If
         RTB1.Refresh()
-        RichTextBox1.Clear()
+        RichTextBox5.Clear()
         ' Minimum and Maximum match the loop's range of 2 to 200, so every value the loop sets is
         ' in range.
         VProgressBar1a.Minimum = 2
@@ -108,7 +108,7 @@ Partial Public Class Form1
 
 
         Try
-            Dim sw As StreamWriter = File.AppendText(save.FileName)
+            Dim sw As StreamWriter = File.CreateText(save.FileName)
             ' The backup is stored as RichTextBox5's RTF. Restore loads it back through Rtf and
             ' then splits the plain Text, so both sides depend on the same control format.
             sw.Write(RichTextBox5.Rtf)
@@ -164,13 +164,13 @@ Partial Public Class Form1
 
         Markinger = 0
 
-        ' The bar's range of 0 to 48 matches the loop counter that is used as its value.
-        VProgressBar1a.Maximum = 48
+        ' The bar's range of 0 to r matches the loop counter that is used as its value.
+        VProgressBar1a.Maximum = r
         VProgressBar1a.Minimum = 0
 
-        ' Only entries 0 to 48 are sent, so the file must yield at least 49 non-empty values. They
-        ' go to addresses 2, 4, … 98.
-        For cycleri As Long = 0 To 48
+        ' Every value the file holds is sent, entry k to address 2k + 2: the 100 values of a
+        ' calibration backup go to addresses 2, 4, … 200.
+        For cycleri As Long = 0 To r
             VProgressBar1a.Value = cycleri
             VProgressBar1a.Update()
             newaf1 = newaf(cycleri)

@@ -77,61 +77,7 @@ Partial Public Class Form1
             Case Is = "5" : ComboBox45.SelectedIndex = 5
             Case Is = "6" : ComboBox45.SelectedIndex = 6
         End Select
-        write("#1" & vbCr & "650" & vbCr)
-        check1 = Val(rx)
-        ' Only a reading of exactly 1 counts as Yes; 0, an empty reply or any other value shows
-        ' No. The same pattern follows for addresses 652, 654 and 656 on Label272, Label274 and
-        ' Label276.
-        If Customlan = 1 Then
-            Dim iniscreen As New IniFile(My.Application.Info.DirectoryPath & "\custom.ini")
-            strData = iniscreen.GetString("Info", "Yes", "no data")
-            If check1 = 1 Then Label270.Text = strData
-            strData = iniscreen.GetString("Info", "No", "no data")
-            If check1 <> 1 Then Label270.Text = strData
-        Else
-            If check1 = 1 Then Label270.Text = "Yes"
-            If check1 <> 1 Then Label270.Text = "No"
-        End If
-        Label270.Update()
-        write("#1" & vbCr & "652" & vbCr)
-        check1 = Val(rx)
-        If Customlan = 1 Then
-            Dim iniscreen As New IniFile(My.Application.Info.DirectoryPath & "\custom.ini")
-            strData = iniscreen.GetString("Info", "Yes", "no data")
-            If check1 = 1 Then Label272.Text = strData
-            strData = iniscreen.GetString("Info", "No", "no data")
-            If check1 <> 1 Then Label272.Text = strData
-        Else
-            If check1 = 1 Then Label272.Text = "Yes"
-            If check1 <> 1 Then Label272.Text = "No"
-        End If
-        Label272.Update()
-        write("#1" & vbCr & "654" & vbCr)
-        check1 = Val(rx)
-        If Customlan = 1 Then
-            Dim iniscreen As New IniFile(My.Application.Info.DirectoryPath & "\custom.ini")
-            strData = iniscreen.GetString("Info", "Yes", "no data")
-            If check1 = 1 Then Label274.Text = strData
-            strData = iniscreen.GetString("Info", "No", "no data")
-            If check1 <> 1 Then Label274.Text = strData
-        Else
-            If check1 = 1 Then Label274.Text = "Yes"
-            If check1 <> 1 Then Label274.Text = "No"
-        End If
-        Label274.Update()
-        write("#1" & vbCr & "656" & vbCr)
-        check1 = Val(rx)
-        If Customlan = 1 Then
-            Dim iniscreen As New IniFile(My.Application.Info.DirectoryPath & "\custom.ini")
-            strData = iniscreen.GetString("Info", "Yes", "no data")
-            If check1 = 1 Then Label276.Text = strData
-            strData = iniscreen.GetString("Info", "No", "no data")
-            If check1 <> 1 Then Label276.Text = strData
-        Else
-            If check1 = 1 Then Label276.Text = "Yes"
-            If check1 <> 1 Then Label276.Text = "No"
-        End If
-        Label276.Update()
+        read_alarms()
         ' Amount addresses 1720 to 1728 (step 2) pair with state addresses 580 to 588. The pairs
         ' are: 1720 with 580 for Label283, 1722 with 582 for Label286, 1724 with 584 for Label282,
         ' 1726 with 586 for Label284, and 1728 with 588 for Label285. Raw hundredths are scaled,
@@ -1227,6 +1173,69 @@ Partial Public Class Form1
         Else
             Me.RTB1.Text = "Refreshing finished. Doser ready to work..."
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Reads the four alarm flags 650/652/654/656 (temperature, liquid, top-off, high water) into
+    ''' Label270/272/274/276, for Read settings (Button113) and the Check button of the alarm box.
+    ''' </summary>
+    Private Sub read_alarms()
+        Dim check1 As Byte
+        write("#1" & vbCr & "650" & vbCr)
+        check1 = Val(rx)
+        ' Only a reading of exactly 1 counts as Yes; 0, an empty reply or any other value shows
+        ' No. The same pattern follows for addresses 652, 654 and 656 on Label272, Label274 and
+        ' Label276.
+        If Customlan = 1 Then
+            Dim iniscreen As New IniFile(My.Application.Info.DirectoryPath & "\custom.ini")
+            strData = iniscreen.GetString("Info", "Yes", "no data")
+            If check1 = 1 Then Label270.Text = strData
+            strData = iniscreen.GetString("Info", "No", "no data")
+            If check1 <> 1 Then Label270.Text = strData
+        Else
+            If check1 = 1 Then Label270.Text = "Yes"
+            If check1 <> 1 Then Label270.Text = "No"
+        End If
+        Label270.Update()
+        write("#1" & vbCr & "652" & vbCr)
+        check1 = Val(rx)
+        If Customlan = 1 Then
+            Dim iniscreen As New IniFile(My.Application.Info.DirectoryPath & "\custom.ini")
+            strData = iniscreen.GetString("Info", "Yes", "no data")
+            If check1 = 1 Then Label272.Text = strData
+            strData = iniscreen.GetString("Info", "No", "no data")
+            If check1 <> 1 Then Label272.Text = strData
+        Else
+            If check1 = 1 Then Label272.Text = "Yes"
+            If check1 <> 1 Then Label272.Text = "No"
+        End If
+        Label272.Update()
+        write("#1" & vbCr & "654" & vbCr)
+        check1 = Val(rx)
+        If Customlan = 1 Then
+            Dim iniscreen As New IniFile(My.Application.Info.DirectoryPath & "\custom.ini")
+            strData = iniscreen.GetString("Info", "Yes", "no data")
+            If check1 = 1 Then Label274.Text = strData
+            strData = iniscreen.GetString("Info", "No", "no data")
+            If check1 <> 1 Then Label274.Text = strData
+        Else
+            If check1 = 1 Then Label274.Text = "Yes"
+            If check1 <> 1 Then Label274.Text = "No"
+        End If
+        Label274.Update()
+        write("#1" & vbCr & "656" & vbCr)
+        check1 = Val(rx)
+        If Customlan = 1 Then
+            Dim iniscreen As New IniFile(My.Application.Info.DirectoryPath & "\custom.ini")
+            strData = iniscreen.GetString("Info", "Yes", "no data")
+            If check1 = 1 Then Label276.Text = strData
+            strData = iniscreen.GetString("Info", "No", "no data")
+            If check1 <> 1 Then Label276.Text = strData
+        Else
+            If check1 = 1 Then Label276.Text = "Yes"
+            If check1 <> 1 Then Label276.Text = "No"
+        End If
+        Label276.Update()
     End Sub
 
 End Class

@@ -335,8 +335,8 @@ Partial Public Class Form1
         Else
             RTB1.Text = "DC#1 pump calibration started. Collect water within next 30 seconds and measure dosed amount - then put in corresponding window."
         End If
-        ' The message is shown before the command goes out. Button126 differs only in sending
-        ' #190.
+        ' The message is shown before the command goes out. Button126 differs only in naming DC#2
+        ' and sending #190.
         write("#189" & vbCr)
     End Sub
 
@@ -350,7 +350,7 @@ Partial Public Class Form1
             strData = IniFile.GetString("Info", "5secondtest", "no data")
             RTB1.Text = strData & vbCr
         Else
-            RTB1.Text = "DC#1 pump calibration started. Collect water within next 30 seconds and measure dosed amount - then put in corresponding window."
+            RTB1.Text = "DC#2 pump calibration started. Collect water within next 30 seconds and measure dosed amount - then put in corresponding window."
         End If
         write("#190" & vbCr)
     End Sub
@@ -419,8 +419,6 @@ Partial Public Class Form1
         Dim str4 As String
 
         If Button128.Text = "Stop calibration" Then
-            RTB1.Text = "Calibration started. Fill cylinder up to 1000ml and click Stop Calibration button again... "
-
             ' The stop command is written before Now is read, so the measured time includes this
             ' write.
             write("#2" & vbCr & "120" & vbCr & 0 & vbCr)
@@ -447,6 +445,7 @@ Partial Public Class Form1
             ' firstpush is taken before the start command is written, so the write time counts
             ' toward the interval.
             firstpush = Now
+            RTB1.Text = "Calibration started. Fill cylinder up to 1000ml and click Stop Calibration button again... "
 
             write("#2" & vbCr & "120" & vbCr & 1 & vbCr)
 

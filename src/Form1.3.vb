@@ -899,15 +899,16 @@ Partial Public Class Form1
                     NumericUpDown27.Value = FormatNumber(var3, 2)
 
                 Case 1
+                    ' Stored in tenths of a degree Celsius (Button47 converts), shown in Fahrenheit.
                     write("#1" & Chr(13) & 546 & Chr(13))
                     var2 = Val(rx)
-                    var3 = var2 / 10
+                    var3 = var2 / 10 * 9 / 5 + 32
                     NumericUpDown26.Value = FormatNumber(var3, 2)
 
 
                     write("#1" & Chr(13) & 548 & Chr(13))
                     var2 = Val(rx)
-                    var3 = var2 / 10
+                    var3 = var2 / 10 * 9 / 5 + 32
                     NumericUpDown27.Value = FormatNumber(var3, 2)
             End Select
 

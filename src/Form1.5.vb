@@ -217,12 +217,12 @@ err:    MsgBox(Err.Description)
         MsgBox(My.Application.Info.DirectoryPath + "\MIREREX.ini")
     End Sub
 
-    Private Sub Button23_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button23_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
         write("#2" & Chr(13) & 1660 & Chr(13) & 0 & Chr(13)) 'access to flash
         write("#100" + Chr(13))
     End Sub
 
-    Private Sub Button24_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button24_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button24.Click
         RTB1.Text = RTB1.Text + "Memory saving in progress, please wait..." + Chr(13)
         RTB1.Refresh()
         VProgressBar1.Minimum = 0
@@ -241,7 +241,7 @@ err:    MsgBox(Err.Description)
         RTB1.Refresh()
     End Sub
 
-    Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
         RTB1.Text = RTB1.Text + "Choose firmware file for uploading... " + Chr(13)
         RTB1.Refresh()
         open_flash()
@@ -334,9 +334,9 @@ err:    MsgBox(Err.Description)
             next1 = 0
             uu = 1
             dd = 1
-            ' Each frame is start byte, block number uu, 255 - uu, 128 data bytes, then the low
-            ' byte of their sum, as in XMODEM checksum mode. The device must answer &H06 before
-            ' the next block goes out.
+            ' Each frame is start byte, block number uu modulo 256, 255 minus that, 128 data bytes,
+            ' then the low byte of their sum, as in XMODEM checksum mode. The device must answer
+            ' &H06 before the next block goes out.
             Do
                 If next1 = 1 Then
                     uu = uu + 1
@@ -362,7 +362,7 @@ err:    MsgBox(Err.Description)
                     VProgressBar1a.Refresh()
                     Exit Sub
                 End If
-                Dim Buf() As Byte = {uu}
+                Dim Buf() As Byte = {uu Mod 256}
                 SerialPort1.Write(Buf, 0, 1)
                 ' Block dd covers Bin((dd - 1) * 128) to Bin(dd * 128 - 1), so dd = 3 sends bytes
                 ' 256 to 383.
@@ -371,7 +371,7 @@ err:    MsgBox(Err.Description)
 
                 '##################### SENDING 128 BAJTS  #####################
 
-                Dim dat As Long = 255 - uu
+                Dim dat As Long = 255 - uu Mod 256
                 Dim fff() As Byte = {dat}
                 SerialPort1.Write(fff, 0, 1)
 
@@ -433,7 +433,7 @@ err:    MsgBox(Err.Description)
         End If
     End Sub
 
-    Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button26.Click
         ' This is sent before the question, so it also goes out when the user cancels.
         write("#2" & Chr(13) & 1660 & Chr(13) & 1 & Chr(13)) 'access to flash
         Dim answer As Integer = 0

@@ -310,7 +310,7 @@ Partial Public Class Form1
         ' This resets the bar to its minimum on each tick.
         VProgressBar1.Value = VProgressBar1.Minimum
     End Sub
-    Private Sub Button1_Click_1(sender As Object, e As EventArgs)
+    Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button1.Click
 
         ' Address 1660 is set to 1 before the defaults are written and back to 0 after them, so
         ' the two writes bracket the whole restore.
@@ -434,7 +434,7 @@ Partial Public Class Form1
 #End Region
 #Region "USB"
 
-    Private Sub VButton1_Click(sender As Object, e As EventArgs)
+    Private Sub VButton1_Click(sender As Object, e As EventArgs) Handles VButton1.Click
 
     End Sub
 #End Region

@@ -688,7 +688,7 @@ err:
     ''' Turns the 40 rows of ListBox1 into 400 comma values, ten per row. Fewer than 40 rows makes
     ''' Items(n) throw.
     ''' </summary>
-    Private Sub Button28_Click_1(sender As System.Object, e As System.EventArgs)
+    Private Sub Button28_Click_1(sender As System.Object, e As System.EventArgs) Handles Button28.Click
         Dim address As Integer
         Dim hour As Integer
         Dim n As Byte

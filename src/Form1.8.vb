@@ -10,7 +10,7 @@ Imports VB = Microsoft.VisualBasic
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button59_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button59_Click(sender As System.Object, e As System.EventArgs) Handles Button59.Click
         Dim backupfile As StreamWriter
         Dim O_backup As SaveFileDialog
         Dim kk As Int32
@@ -22,7 +22,7 @@ Partial Public Class Form1
         RTB1.Text = RTB1.Text & "Memory backup encoding. Please wait.." & vbCr
         RTB1.Refresh()
 
-        RichTextBox1.Clear()
+        RichTextBox5.Clear()
 
         VProgressBar1a.Minimum = 2
         VProgressBar1a.Maximum = 1224
@@ -54,10 +54,9 @@ Backup:     VProgressBar1a.Value = kk
 
         Try
 
-            ' If the dialog is cancelled, FileName is empty and AppendText throws. The exception
-            ' is swallowed and nothing is written. An existing file of the same name is appended
-            ' to, not replaced.
-            backupfile = File.AppendText(O_backup.FileName)
+            ' If the dialog is cancelled, FileName is empty and CreateText throws. The exception
+            ' is swallowed and nothing is written. An existing file of the same name is replaced.
+            backupfile = File.CreateText(O_backup.FileName)
             backupfile.Write(RichTextBox5.Rtf)
             backupfile.Flush()
 
@@ -73,7 +72,7 @@ Backup:     VProgressBar1a.Value = kk
 
     End Sub
 
-    Private Sub Button78_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button78_Click(sender As System.Object, e As System.EventArgs) Handles Button78.Click
         Dim kk As Long
         Dim configfile As StreamReader
         Dim O_backupr As OpenFileDialog
@@ -249,7 +248,7 @@ Restore_backup: VProgressBar1a.Value = kk
         If ComboBox5.SelectedIndex = 2 Then NumericUpDown22.Enabled = True Else NumericUpDown22.Enabled = False
     End Sub
 
-    Private Sub VGroupBox2_Enter(sender As System.Object, e As System.EventArgs) Handles VGroupBox2.Enter, VGroupBox4.Enter, VGroupBox1.Enter, VGroupBox9.Enter
+    Private Sub VGroupBox2_Enter(sender As System.Object, e As System.EventArgs) Handles VGroupBox2.Enter, VGroupBox4.Enter, VGroupBox1.Enter, VGroupBox9.Enter, GroupBox21.Enter
 
     End Sub
 

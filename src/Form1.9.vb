@@ -311,7 +311,7 @@ Partial Public Class Form1
         End If
 
         lc = 0
-        read_item()
+        If ListBox1.SelectedItem <> Nothing Then read_item()
 
     End Sub
     Private Sub Button21_Click_2(sender As System.Object, e As System.EventArgs) Handles Button21.Click
@@ -360,7 +360,7 @@ Partial Public Class Form1
             ListBox1.Items(iq) = xx
         End If
         lc = 0
-        read_item()
+        If ListBox1.SelectedItem <> Nothing Then read_item()
     End Sub
     Private Sub Button22_Click_2(sender As System.Object, e As System.EventArgs) Handles Button22.Click
         ' The reply in rx is echoed to RTB1 before the fixed confirmation line.

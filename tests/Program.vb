@@ -15,6 +15,9 @@ Friend Module Program
     End Sub
 
     Friend Function StartForm() As Form1
+        ' Earlier tests' forms are finalized here rather than while this one is built.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
         Dim form As New Form1()
         form.Show()
         Pump()

@@ -14,6 +14,8 @@ echo "Doser stand-in on $DOSER_PORT"
 export MONO_IOMAP=all
 export PATH="$PWD/stubs:$PATH"
 export LD_PRELOAD="$PWD/stubs/bin/ptyshim.so"
+# Mono 6.8's default nursery crashes the garbage collector after a firmware upload or a backup.
+export MONO_GC_PARAMS="${MONO_GC_PARAMS:-nursery-size=256m}"
 if [ -n "$DISPLAY" ]; then
     mono src/bin/Debug/net48/DrasaRex.exe
 else

@@ -48,6 +48,38 @@ Friend Module Program
         Pump()
     End Sub
 
+    ''' <summary>
+    ''' Clicks the control and answers the file dialog it opens with the path, from a timer started
+    ''' before the click; the next tick answers the question whether to replace the file.
+    ''' </summary>
+    Friend Sub ClickAnswering(ByVal button As Control, ByVal path As String)
+        ' Mono's file dialog opens on the desktop folder and refuses every name while it is missing.
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
+        Dim answer As New Timer With {.Interval = 300}
+        AddHandler answer.Tick, Sub() AnswerDialog(path)
+        answer.Start()
+        Click(button)
+        answer.Dispose()
+    End Sub
+
+    Private Sub AnswerDialog(ByVal path As String)
+        Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.AcceptButton IsNot Nothing)
+        If dialog Is Nothing Then Return
+        For Each box As ComboBox In AllControls(dialog).OfType(Of ComboBox)()
+            If box.DropDownStyle = ComboBoxStyle.DropDown Then box.Text = path
+        Next
+        dialog.BeginInvoke(New MethodInvoker(AddressOf dialog.AcceptButton.PerformClick))
+    End Sub
+
+    Private Iterator Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
+        For Each child As Control In parent.Controls
+            Yield child
+            For Each inner As Control In AllControls(child)
+                Yield inner
+            Next
+        Next
+    End Function
+
     ''' <summary>Lets timers and queued messages run for the given time.</summary>
     Friend Sub Pump(Optional ByVal milliseconds As Integer = 50)
         Dim until As Date = Now.AddMilliseconds(milliseconds)

@@ -53,4 +53,16 @@ Public Class SystemTests
         form.Close()
     End Sub
 
+    <Fact>
+    Public Sub MemoryReadLogsTheEvenRegisters()
+        FirstStart()
+        Dim form As Form1 = Connect(doser)
+        WriteRegister(form, 510, 4321)
+        Click(form.Button24)
+        Dim values As String = form.RTB1.Text.Substring(form.RTB1.Text.IndexOf("please wait...") + 14)
+        Assert.EndsWith(" 4321Done.", values.TrimEnd())
+        Assert.Equal(256, values.Split(" "c).Length - 1)
+        form.Close()
+    End Sub
+
 End Class

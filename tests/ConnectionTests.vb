@@ -21,9 +21,7 @@ Public Class ConnectionTests
     Public Sub ReadSettingsShowsWhatTheProgramWrote()
         FirstStart()
         Dim form As Form1 = Connect(doser)
-        form.TextBox13.Text = "1756"
-        form.TextBox14.Text = "42"
-        Click(form.Button106)
+        WriteRegister(form, 1756, 42)
         Assert.Equal("42", doser.Register(1756))
         Click(form.Button113)
         Assert.Equal(42D, form.NumericUpDown44.Value)

@@ -5,12 +5,6 @@ Public Class FirmwareAndBackupTests
 
     Private ReadOnly folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "drasarex-" & Guid.NewGuid().ToString("N"))).FullName
 
-    Private Sub WriteRegister(ByVal form As Form1, ByVal address As Integer, ByVal value As Integer)
-        form.TextBox13.Text = address.ToString()
-        form.TextBox14.Text = value.ToString()
-        Click(form.Button106)
-    End Sub
-
     ' 40000 bytes are 313 blocks, so the block number passes 255 and wraps.
     <Theory>
     <InlineData(1000)>

@@ -32,6 +32,13 @@ Friend Module Program
         Return form
     End Function
 
+    ''' <summary>Writes a register through the service tools' Write register (Button106).</summary>
+    Friend Sub WriteRegister(ByVal form As Form1, ByVal address As Integer, ByVal value As Integer)
+        form.TextBox13.Text = address.ToString()
+        form.TextBox14.Text = value.ToString()
+        Click(form.Button106)
+    End Sub
+
     ''' <summary>Brings the tab that holds the control to the front, then clicks it.</summary>
     Friend Sub Click(ByVal button As Control)
         Dim parent As Control = button.Parent

@@ -3,12 +3,6 @@ Imports System.IO
 Public Class SystemTests
     Inherits WithDoser
 
-    Private Sub WriteRegister(ByVal form As Form1, ByVal address As Integer, ByVal value As Integer)
-        form.TextBox13.Text = address.ToString()
-        form.TextBox14.Text = value.ToString()
-        Click(form.Button106)
-    End Sub
-
     <Fact>
     Public Sub DefaultSettingsAndSoftResetReachTheDoser()
         FirstStart()

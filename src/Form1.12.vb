@@ -82,7 +82,7 @@ Partial Public Class Form1
                 ' convert_time_int sets int_time from the picker text. It must run before the 1674
                 ' write, which sends int_time.
                 convert_time_int(DateTimePicker8.Text)
-                write("#2" & vbCr & 150 & vbCr & NumericUpDown2.Value * 10 & vbCr)
+                write("#2" & vbCr & 150 & vbCr & CInt(NumericUpDown2.Value * 10) & vbCr)
 
 
                 Select Case ComboBox33.SelectedIndex
@@ -202,7 +202,7 @@ Partial Public Class Form1
             If CheckBox8.Checked = True Then
                 ' This sends pump 2's amount scaled by 100 to register 152, before the daily count
                 ' is chosen.
-                write("#2" & vbCr & "152" & vbCr & NumericUpDown3.Value * 100 & vbCr)
+                write("#2" & vbCr & "152" & vbCr & CInt(NumericUpDown3.Value * 100) & vbCr)
                 Dim pump2_max_volume_selected As Integer
                 ' This list has no 144 entry, so index 7 here is 11, while in pump 1's list 11 is
                 ' index 8.
@@ -305,7 +305,7 @@ Partial Public Class Form1
             'Pump3
             If CheckBox38.Checked = True Then
                 'Pump3 page 300-348
-                write("#2" & vbCr & "154" & vbCr & NumericUpDown7.Value * 100 & vbCr)
+                write("#2" & vbCr & "154" & vbCr & CInt(NumericUpDown7.Value * 100) & vbCr)
                 Dim pump3_max_volume_selected As Integer
                 Select Case ComboBox10.SelectedIndex
                     Case 0
@@ -400,7 +400,7 @@ Partial Public Class Form1
 
             'Pump4 page 350-398
             If CheckBox39.Checked = True Then
-                write("#2" & vbCr & "156" & vbCr & NumericUpDown23.Value * 100 & vbCr)
+                write("#2" & vbCr & "156" & vbCr & CInt(NumericUpDown23.Value * 100) & vbCr)
                 Dim pump4_max_volume_selected As Integer
                 Select Case ComboBox11.SelectedIndex
                     Case 0
@@ -498,7 +498,7 @@ Partial Public Class Form1
 
             'Pump #5
             If CheckBox40.Checked = True Then
-                write("#2" & vbCr & "158" & vbCr & NumericUpDown24.Value * 100 & vbCr)
+                write("#2" & vbCr & "158" & vbCr & CInt(NumericUpDown24.Value * 100) & vbCr)
                 Dim pump5_max_volume_selected As Integer
                 Select Case ComboBox12.SelectedIndex
                     Case 0

@@ -75,9 +75,9 @@ Partial Public Class Form1
             If get_val = 0 Then
                 get_val = 0.1
             End If
-            ' Setting Value outside the control's Minimum to Maximum range throws, and this method
-            ' has no handler, so one out-of-range reply stops every read after it.
-            NumericUpDown2.Value = CDec(get_val)
+            ' A reply outside the control's Minimum to Maximum range is shown at the nearer limit,
+            ' since setting Value outside it throws and would stop every read after it.
+            NumericUpDown2.Value = Math.Min(Math.Max(CDec(get_val), NumericUpDown2.Minimum), NumericUpDown2.Maximum)
 
             NumericUpDown2.Update()
 
@@ -89,7 +89,7 @@ Partial Public Class Form1
             If get_val = 0 Then
                 get_val = 0.01
             End If
-            NumericUpDown3.Value = CDec(get_val)
+            NumericUpDown3.Value = Math.Min(Math.Max(CDec(get_val), NumericUpDown3.Minimum), NumericUpDown3.Maximum)
 
             NumericUpDown3.Update()
 
@@ -100,7 +100,7 @@ Partial Public Class Form1
             If get_val = 0 Then
                 get_val = 0.01
             End If
-            NumericUpDown7.Value = CDec(get_val)
+            NumericUpDown7.Value = Math.Min(Math.Max(CDec(get_val), NumericUpDown7.Minimum), NumericUpDown7.Maximum)
 
             NumericUpDown7.Update()
 
@@ -112,7 +112,7 @@ Partial Public Class Form1
             If get_val = 0 Then
                 get_val = 0.01
             End If
-            NumericUpDown23.Value = CDec(get_val)
+            NumericUpDown23.Value = Math.Min(Math.Max(CDec(get_val), NumericUpDown23.Minimum), NumericUpDown23.Maximum)
 
             NumericUpDown23.Update()
 
@@ -123,7 +123,7 @@ Partial Public Class Form1
             If get_val = 0 Then
                 get_val = 0.01
             End If
-            NumericUpDown24.Value = CDec(get_val)
+            NumericUpDown24.Value = Math.Min(Math.Max(CDec(get_val), NumericUpDown24.Minimum), NumericUpDown24.Maximum)
 
             NumericUpDown24.Update()
 

@@ -218,10 +218,10 @@ errorhandler:
                 nord = 6000 / hHzwhism
                 NumericUpDown29.Value = nord
                 NumericUpDown29.Update()
-            Else
-                NumericUpDown29.Enabled = False
-                Button48.Enabled = False
             End If
+        Else
+            NumericUpDown29.Enabled = False
+            Button48.Enabled = False
         End If
     End Sub
 
@@ -240,7 +240,7 @@ errorhandler:
     Private Sub Button61_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button61.Click
         Dim ANT As Integer
         ' Sent in tenths.
-        write("#2" & vbCr & 150 & vbCr & NumericUpDown2.Value * 10 & vbCr)
+        write("#2" & vbCr & 150 & vbCr & CInt(NumericUpDown2.Value * 10) & vbCr)
         ' Maps the list position to 1, 2, 4, 6, 12 or 24. With no selection, ANT stays 0, and 0 is
         ' sent.
         Select Case ComboBox8.SelectedIndex
@@ -397,22 +397,21 @@ errorhandler:
 
         Dim ln2, ab2, sc2, spac2, sac2 As Integer
         ' Each product is rounded into an Integer. With A = 2 and 30 days, ln2 is 60. A picker
-        ' date after today gives negative days and a negative product, and only the upper end is
-        ' clamped below.
+        ' date after today gives negative days and a negative product, which shows as 0.
         ln2 = A * lateraldays
         ab2 = A * abdomdays
         sc2 = A * scapdays
         spac2 = A * spacdays
         sac2 = A * sacrdasy
 
-        ' Bars are capped at 2700. ProgressBar throws if Value is below Minimum, so every product
-        ' here must be 0 or more.
+        ' Bars are capped at 2700 and floored at 0, as ProgressBar throws if Value is below
+        ' Minimum.
         ProgressBar18.Maximum = 2700
         ProgressBar18.Minimum = 0
         If ln2 > ProgressBar18.Maximum Then
             ProgressBar18.Value = 2700
         Else
-            ProgressBar18.Value = ln2
+            ProgressBar18.Value = Math.Max(0, ln2)
         End If
 
         ProgressBar16.Maximum = 2700
@@ -420,7 +419,7 @@ errorhandler:
         If ab2 > ProgressBar16.Maximum Then
             ProgressBar16.Value = 2700
         Else
-            ProgressBar16.Value = ab2
+            ProgressBar16.Value = Math.Max(0, ab2)
         End If
 
         ProgressBar14.Maximum = 2700
@@ -428,7 +427,7 @@ errorhandler:
         If sc2 > ProgressBar14.Maximum Then
             ProgressBar14.Value = 2700
         Else
-            ProgressBar14.Value = sc2
+            ProgressBar14.Value = Math.Max(0, sc2)
         End If
 
         ProgressBar12.Maximum = 2700
@@ -436,7 +435,7 @@ errorhandler:
         If spac2 > ProgressBar12.Maximum Then
             ProgressBar12.Value = 2700
         Else
-            ProgressBar12.Value = spac2
+            ProgressBar12.Value = Math.Max(0, spac2)
         End If
 
         ProgressBar17.Maximum = 2700
@@ -444,7 +443,7 @@ errorhandler:
         If sac2 > ProgressBar17.Maximum Then
             ProgressBar17.Value = 2700
         Else
-            ProgressBar17.Value = sac2
+            ProgressBar17.Value = Math.Max(0, sac2)
         End If
 
         ProgressBar18.Refresh()
@@ -504,12 +503,12 @@ errorhandler:
     End Sub
 
     Private Sub NumericUpDown32_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown32.ValueChanged
-        ' Moving NumericUpDown31 up and back down raises its ValueChanged twice, which makes the
-        ' labels follow NumericUpDown32. If NumericUpDown31 is already at Maximum, the +1 is out
-        ' of range and throws.
-        NumericUpDown31.Value = NumericUpDown31.Value + 1
+        ' Moving NumericUpDown31 one step and back raises its ValueChanged twice, which makes the
+        ' labels follow NumericUpDown32. At Maximum the step goes down instead of up.
+        Dim nudge As Integer = If(NumericUpDown31.Value < NumericUpDown31.Maximum, 1, -1)
+        NumericUpDown31.Value = NumericUpDown31.Value + nudge
         NumericUpDown31.Update()
-        NumericUpDown31.Value = NumericUpDown31.Value - 1
+        NumericUpDown31.Value = NumericUpDown31.Value - nudge
         NumericUpDown31.Update()
 
     End Sub

@@ -118,29 +118,34 @@ Partial Public Class Form1
         write("#1" & vbCr & 94 & vbCr)
         AWCleveladj = Val(rx)
         ' The spinner value N relates to the stored value by N = 60000 / raw / 2, so raw 400 gives
-        ' 150 and then 75. Button67 writes the inverse, 60000 / (N * 2).
-        cycle_time = 60000 / AWCleveladj
-        rateint = cycle_time
-        Label327.Text = cycle_time
-        Label327.Update()
-        AWCleveladj = Label327.Text
-        AWCleveladj = AWCleveladj / 2
-        ' Assigning a value outside the control's Minimum..Maximum throws
-        ' ArgumentOutOfRangeException.
-        NumericUpDown50.Value = AWCleveladj
+        ' 150 and then 75. Button67 writes the inverse, 60000 / (N * 2). A raw 0 (never set) has
+        ' no rate, so the label and spinner keep what they show.
+        If AWCleveladj <> 0 Then
+            cycle_time = 60000 / AWCleveladj
+            rateint = cycle_time
+            Label327.Text = cycle_time
+            Label327.Update()
+            AWCleveladj = Label327.Text
+            AWCleveladj = AWCleveladj / 2
+            ' Assigning a value outside the control's Minimum..Maximum throws
+            ' ArgumentOutOfRangeException.
+            NumericUpDown50.Value = AWCleveladj
+        End If
 
         write("#1" & vbCr & 90 & vbCr)
         AWCleveladj = Val(rx)
         ' This uses the same scaling as address 94, but Label221 shows the Integer-rounded value.
         ' Raw 90 gives 667 here rather than 666.67.
-        cycle_time = 60000 / AWCleveladj
-        rateint = cycle_time
-        Label221.Text = rateint
-        Label221.Update()
+        If AWCleveladj <> 0 Then
+            cycle_time = 60000 / AWCleveladj
+            rateint = cycle_time
+            Label221.Text = rateint
+            Label221.Update()
 
-        AWCleveladj = Label221.Text
-        AWCleveladj = AWCleveladj / 2
-        NumericUpDown51.Value = AWCleveladj
+            AWCleveladj = Label221.Text
+            AWCleveladj = AWCleveladj / 2
+            NumericUpDown51.Value = AWCleveladj
+        End If
 
         pause(5)
 
@@ -461,7 +466,7 @@ Partial Public Class Form1
         Dim testn As String
         Dim multvalue As String
         ' Indexes 0 to 4 select addresses 140 to 148 in steps of 2. With no selection, nothing is
-        ' requested and rx is read as it stands.
+        ' requested or written.
         Select Case ComboBox38.SelectedIndex
 
             Case 0
@@ -474,7 +479,8 @@ Partial Public Class Form1
                 write("#1" & vbCr & 146 & vbCr)
             Case 4
                 write("#1" & vbCr & 148 & vbCr)
-
+            Case Else
+                Exit Sub
 
         End Select
         Dim tt As String

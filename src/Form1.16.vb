@@ -201,7 +201,7 @@ Partial Public Class Form1
     Private Sub Button105_Click(sender As Object, e As EventArgs) Handles Button105.Click
         Select Case ComboBox40.SelectedIndex
             Case 0
-                CheckBox6.Name = TextBox12.Text
+                CheckBox6.Text = TextBox12.Text
                 CheckBox6.Update()
                 Label247.Text = TextBox12.Text
                 ' Update paints each label now rather than after the handler returns, since the
@@ -230,7 +230,7 @@ Partial Public Class Form1
                 End If
 
             Case 1
-                CheckBox8.Name = TextBox12.Text
+                CheckBox8.Text = TextBox12.Text
                 CheckBox8.Update()
                 Label312.Text = TextBox12.Text
                 Label312.Update()
@@ -254,7 +254,7 @@ Partial Public Class Form1
                 End If
 
             Case 2
-                CheckBox38.Name = TextBox12.Text
+                CheckBox38.Text = TextBox12.Text
                 CheckBox38.Update()
                 Label313.Text = TextBox12.Text
                 Label313.Update()
@@ -278,7 +278,7 @@ Partial Public Class Form1
                 End If
 
             Case 3
-                CheckBox39.Name = TextBox12.Text
+                CheckBox39.Text = TextBox12.Text
                 CheckBox39.Update()
                 Label314.Text = TextBox12.Text
                 Label314.Update()
@@ -301,7 +301,7 @@ Partial Public Class Form1
                     RTB1.Text = "Pump #4 Liquid name saved..."
                 End If
             Case 4
-                CheckBox40.Name = TextBox12.Text
+                CheckBox40.Text = TextBox12.Text
                 CheckBox40.Update()
                 Label315.Text = TextBox12.Text
                 Label315.Update()

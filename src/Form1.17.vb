@@ -100,7 +100,7 @@ Partial Public Class Form1
         If Customlan = 1 Then
             Dim customini As New IniFile(My.Application.Info.DirectoryPath & "\" & "custom.ini")
             strData = customini.GetString("Info", "Savebackupfile", "no data")
-            RTB1.Text = strData & vbCr
+            save.Title = strData
         Else
             save.Title = "Save backup file "
         End If
@@ -113,12 +113,13 @@ Partial Public Class Form1
             ' then splits the plain Text, so both sides depend on the same control format.
             sw.Write(RichTextBox5.Rtf)
             sw.Flush()
+            sw.Close()
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
         ' The form closes after export whether or not the file was written, as the message above
-        ' tells the user.
+        ' tells the user; a file that could not be written is reported first.
         Close()
 
 
@@ -132,16 +133,20 @@ Partial Public Class Form1
         If Customlan = 1 Then
             Dim customini As New IniFile(My.Application.Info.DirectoryPath & "\" & "custom.ini")
             strData = customini.GetString("Info", "Openbackupfile", "no data")
-            RTB1.Text = strData & vbCr
+            open.Title = strData
         Else
             open.Title = "Open backup file"
         End If
         open.ShowDialog(Me)
         Try
-            open.OpenFile()
+            open.OpenFile().Close()
             Dim oNhF As StreamReader = File.OpenText(open.FileName)
-            RichTextBox5.Rtf = oNhF.ReadToEnd()
+            Using oNhF
+                RichTextBox5.Rtf = oNhF.ReadToEnd()
+            End Using
         Catch ex As Exception
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
         RichTextBox5.Update()
         Dim af1, newaf1, newestaf1 As String

@@ -164,8 +164,8 @@ Partial Public Class Form1
             Label285.Text = "OFF"
             Label285.Update()
         End If
-        ' Only this block depends on the port being open. The reads before it and those after End
-        ' If run either way.
+        ' With the port closed, the reads before this block have already run, and the handler
+        ' ends here with the connect-first message.
         If SerialPort1.IsOpen Then
             pause(200)
             NumericUpDown2.Enabled = True
@@ -191,14 +191,14 @@ Partial Public Class Form1
             readValue = Val(rx)
             ' The channel-1 amount at 150 is held in tenths, while the amounts at 152 to 158 are
             ' in hundredths: raw 25 shows 2.5 here and 0.25 on the other channels. A zero reading
-            ' is shown as the smallest step, 0.1 or 0.01. Assigning a value outside the control's
-            ' Minimum to Maximum raises ArgumentOutOfRangeException.
+            ' is shown as the smallest step, 0.1 or 0.01. A reading outside the control's Minimum
+            ' to Maximum is shown at the nearer limit, as assigning it would throw.
             readValue = readValue / 10
             If readValue = 0 Then
                 readValue = 0.1
             Else
             End If
-            NumericUpDown2.Value = readValue
+            NumericUpDown2.Value = Math.Min(Math.Max(CDec(readValue), NumericUpDown2.Minimum), NumericUpDown2.Maximum)
             NumericUpDown2.Update()
             write("#1" & vbCr & "152" & vbCr)
             readValue = Val(rx)
@@ -207,7 +207,7 @@ Partial Public Class Form1
                 readValue = 0.01
             Else
             End If
-            NumericUpDown3.Value = readValue
+            NumericUpDown3.Value = Math.Min(Math.Max(CDec(readValue), NumericUpDown3.Minimum), NumericUpDown3.Maximum)
             NumericUpDown3.Update()
             write("#1" & vbCr & "154" & vbCr)
             readValue = Val(rx)
@@ -216,7 +216,7 @@ Partial Public Class Form1
                 readValue = 0.01
             Else
             End If
-            NumericUpDown7.Value = readValue
+            NumericUpDown7.Value = Math.Min(Math.Max(CDec(readValue), NumericUpDown7.Minimum), NumericUpDown7.Maximum)
             NumericUpDown7.Update()
             write("#1" & vbCr & "156" & vbCr)
             readValue = Val(rx)
@@ -225,7 +225,7 @@ Partial Public Class Form1
                 readValue = 0.01
             Else
             End If
-            NumericUpDown23.Value = readValue
+            NumericUpDown23.Value = Math.Min(Math.Max(CDec(readValue), NumericUpDown23.Minimum), NumericUpDown23.Maximum)
             NumericUpDown23.Update()
             write("#1" & vbCr & "158" & vbCr)
             readValue = Val(rx)
@@ -234,7 +234,7 @@ Partial Public Class Form1
                 readValue = 0.01
             Else
             End If
-            NumericUpDown24.Value = readValue
+            NumericUpDown24.Value = Math.Min(Math.Max(CDec(readValue), NumericUpDown24.Minimum), NumericUpDown24.Maximum)
             NumericUpDown24.Update()
             write("#1" & vbCr & "160" & vbCr)
             intValue = Val(rx)
@@ -436,6 +436,7 @@ Partial Public Class Form1
             Else
                 Me.RTB1.Text = "Connect first!"
             End If
+            Exit Sub
         End If
         pause(5)
         write("#1" & vbCr & "98" & vbCr)
@@ -849,7 +850,8 @@ Partial Public Class Form1
         fillRatio = Label54.Text / Label186.Text
         ' dosesLeft is an Integer, so the quotient is rounded to whole doses with banker's
         ' rounding. For example, 45.0 / 2.5 gives 18, and 45.0 / 4.0 gives 11.25, stored as 11.
-        dosesLeft = Label54.Text / Label144.Text
+        ' A dose of 0, or an empty reply, has no quotient and shows 0 doses left.
+        dosesLeft = If(doseAmount = 0, 0, Label54.Text / Label144.Text)
         Label134.Text = dosesLeft
 
         ' The seven buckets share edges and each upper bound is inclusive, so exactly one image is
@@ -903,7 +905,7 @@ Partial Public Class Form1
         doseAmount = doseAmount / 100
         Label145.Text = doseAmount
         Label145.Update()
-        dosesLeft = Label55.Text / Label145.Text
+        dosesLeft = If(doseAmount = 0, 0, Label55.Text / Label145.Text)
         Label135.Text = dosesLeft
         fillRatio = Label55.Text / Label192.Text
         If fillRatio >= 0 And fillRatio <= 0.03 Then
@@ -950,7 +952,7 @@ Partial Public Class Form1
         doseAmount = doseAmount / 100
         Label146.Text = doseAmount
         Label146.Update()
-        dosesLeft = Label91.Text / Label146.Text
+        dosesLeft = If(doseAmount = 0, 0, Label91.Text / Label146.Text)
         Label136.Text = dosesLeft
         fillRatio = Label91.Text / Label193.Text
         If fillRatio >= 0 And fillRatio <= 0.03 Then
@@ -997,7 +999,7 @@ Partial Public Class Form1
         doseAmount = doseAmount / 100
         Label147.Text = doseAmount
         Label147.Update()
-        dosesLeft = Label92.Text / Label147.Text
+        dosesLeft = If(doseAmount = 0, 0, Label92.Text / Label147.Text)
         Label137.Text = dosesLeft
         fillRatio = Label92.Text / Label194.Text
         If fillRatio >= 0 And fillRatio <= 0.03 Then
@@ -1044,7 +1046,7 @@ Partial Public Class Form1
         doseAmount = doseAmount / 100
         Label148.Text = doseAmount
         Label148.Update()
-        dosesLeft = Label123.Text / Label148.Text
+        dosesLeft = If(doseAmount = 0, 0, Label123.Text / Label148.Text)
         Label138.Text = dosesLeft
         fillRatio = Label123.Text / Label195.Text
         If fillRatio >= 0 And fillRatio <= 0.03 Then

@@ -273,7 +273,7 @@ Partial Public Class Form1
         Dim ports As String() = SerialPort.GetPortNames()
         RTB1.Text = "The following serial ports were found:"
         For Each str1 In ports
-            RTB1.Text = RTB1.Text & str1
+            RTB1.Text = RTB1.Text & " " & str1
         Next
     End Sub
 

@@ -73,8 +73,9 @@ bledy: ' error handling
 
     Sub scrolldown()
         On Error GoTo bledy
-        ' Moves the caret after the last character of RTB1.
+        ' Moves the caret after the last character of RTB1 and scrolls it into view.
         RTB1.SelectionStart = RTB1.Text.Length
+        RTB1.ScrollToCaret()
         Exit Sub
 bledy:
         MsgBox(Err.Description)
@@ -135,7 +136,7 @@ bledy:
         Label159.Text = value
         TextBox12.Text = value
         TextBox12.Update()
-        CheckBox6.Name = TextBox12.Text
+        CheckBox6.Text = TextBox12.Text
         CheckBox6.Update()
         Label247.Text = TextBox12.Text
         Label247.Update()
@@ -151,7 +152,7 @@ bledy:
         Label160.Text = value
         TextBox12.Text = value
         TextBox12.Update()
-        CheckBox8.Name = TextBox12.Text
+        CheckBox8.Text = TextBox12.Text
         CheckBox8.Update()
         Label312.Text = TextBox12.Text
         Label312.Update()
@@ -167,7 +168,7 @@ bledy:
         Label161.Text = value
         TextBox12.Text = value
         TextBox12.Update()
-        CheckBox38.Name = TextBox12.Text
+        CheckBox38.Text = TextBox12.Text
         CheckBox38.Update()
         Label313.Text = TextBox12.Text
         Label313.Update()
@@ -183,7 +184,7 @@ bledy:
         Label162.Text = value
         TextBox12.Text = value
         TextBox12.Update()
-        CheckBox39.Name = TextBox12.Text
+        CheckBox39.Text = TextBox12.Text
         CheckBox39.Update()
         Label314.Text = TextBox12.Text
         Label314.Update()
@@ -198,7 +199,7 @@ bledy:
         Label163.Text = value
         TextBox12.Text = value
         TextBox12.Update()
-        CheckBox40.Name = TextBox12.Text
+        CheckBox40.Text = TextBox12.Text
         CheckBox40.Update()
         Label315.Text = TextBox12.Text
         Label315.Update()

@@ -209,9 +209,10 @@ Partial Public Class Form1
                         tmp_direkt = tmp_direkt * 9
                         tmp_direkt = tmp_direkt / 5
                         tmp_direkt = tmp_direkt + 32
-                        ' The 90 limit is tested after conversion, so any reading of 90ºF or more
-                        ' shows N/A. Unlike the Celsius Case, the #28 and #29 reads still run.
-                        If tmp_direkt < 90 Then
+                        ' The 90ºC limit is tested after conversion, as 194ºF, so any reading of
+                        ' 194ºF or more shows N/A. Unlike the Celsius Case, the #28 and #29 reads
+                        ' still run.
+                        If tmp_direkt < 90 * 9 / 5 + 32 Then
 
                             Label42.Text = FormatNumber(tmp_direkt, 1)
                             Label42.Text = Label42.Text & "ºF"
@@ -392,9 +393,9 @@ Partial Public Class Form1
                 Label159.Text = readstring
                 TextBox12.Text = readstring
                 TextBox12.Update()
-                ' Name is set, not Text, so the check box caption stays as it was. TextBox12 is
+                ' The name becomes the check box caption and the labels' text. TextBox12 is
                 ' reused as a staging field and ends holding the liquid5 name.
-                CheckBox6.Name = TextBox12.Text
+                CheckBox6.Text = TextBox12.Text
                 CheckBox6.Update()
                 Label247.Text = TextBox12.Text
                 Label247.Update()
@@ -409,7 +410,7 @@ Partial Public Class Form1
                 Label160.Text = readstring
                 TextBox12.Text = readstring
                 TextBox12.Update()
-                CheckBox8.Name = TextBox12.Text
+                CheckBox8.Text = TextBox12.Text
                 CheckBox8.Update()
                 Label312.Text = TextBox12.Text
                 Label312.Update()
@@ -424,7 +425,7 @@ Partial Public Class Form1
                 Label161.Text = readstring
                 TextBox12.Text = readstring
                 TextBox12.Update()
-                CheckBox38.Name = TextBox12.Text
+                CheckBox38.Text = TextBox12.Text
                 CheckBox38.Update()
                 Label313.Text = TextBox12.Text
                 Label313.Update()
@@ -439,7 +440,7 @@ Partial Public Class Form1
                 Label162.Text = readstring
                 TextBox12.Text = readstring
                 TextBox12.Update()
-                CheckBox39.Name = TextBox12.Text
+                CheckBox39.Text = TextBox12.Text
                 CheckBox39.Update()
                 Label314.Text = TextBox12.Text
                 Label314.Update()
@@ -454,7 +455,7 @@ Partial Public Class Form1
                 Label163.Text = readstring
                 TextBox12.Text = readstring
                 TextBox12.Update()
-                CheckBox40.Name = TextBox12.Text
+                CheckBox40.Text = TextBox12.Text
                 CheckBox40.Update()
                 Label315.Text = TextBox12.Text
                 Label315.Update()
@@ -474,7 +475,7 @@ Partial Public Class Form1
                 Label159.Text = readstring
                 TextBox12.Text = readstring
                 TextBox12.Update()
-                CheckBox6.Name = TextBox12.Text
+                CheckBox6.Text = TextBox12.Text
                 CheckBox6.Update()
                 Label247.Text = TextBox12.Text
                 Label247.Update()
@@ -489,7 +490,7 @@ Partial Public Class Form1
                 Label160.Text = readstring
                 TextBox12.Text = readstring
                 TextBox12.Update()
-                CheckBox8.Name = TextBox12.Text
+                CheckBox8.Text = TextBox12.Text
                 CheckBox8.Update()
                 Label312.Text = TextBox12.Text
                 Label312.Update()
@@ -504,7 +505,7 @@ Partial Public Class Form1
                 Label161.Text = readstring
                 TextBox12.Text = readstring
                 TextBox12.Update()
-                CheckBox38.Name = TextBox12.Text
+                CheckBox38.Text = TextBox12.Text
                 CheckBox38.Update()
                 Label313.Text = TextBox12.Text
                 Label313.Update()
@@ -519,7 +520,7 @@ Partial Public Class Form1
                 Label162.Text = readstring
                 TextBox12.Text = readstring
                 TextBox12.Update()
-                CheckBox39.Name = TextBox12.Text
+                CheckBox39.Text = TextBox12.Text
                 CheckBox39.Update()
                 Label314.Text = TextBox12.Text
                 Label314.Update()
@@ -534,7 +535,7 @@ Partial Public Class Form1
                 Label163.Text = readstring
                 TextBox12.Text = readstring
                 TextBox12.Update()
-                CheckBox40.Name = TextBox12.Text
+                CheckBox40.Text = TextBox12.Text
                 CheckBox40.Update()
                 Label315.Text = TextBox12.Text
                 Label315.Update()
@@ -924,8 +925,6 @@ Partial Public Class Form1
 
 
             write("#2" & Chr(13) & 1660 & Chr(13) & 0 & Chr(13)) '1660 INFO
-            RTB1.Text = RTB1.Text & "Connected and settings refreshed. Doser ready to use. .." & Chr(13) & Chr(13)
-            RTB1.Refresh()
 
 
         ElseIf rx = "Err" Then
@@ -970,7 +969,8 @@ err1:
             RTB1.Text = RTB1.Text & readstring & Chr(13) & Chr(13) & Chr(13)
             RTB1.Refresh()
         Else
-
+            RTB1.Text = RTB1.Text & "Connection attempt failed. Check the COM port and the doser's power, or contact the manufacturer." & Chr(13) & Chr(13) & Chr(13)
+            RTB1.Refresh()
         End If
         ' The error path clears register 1660 as the success path does. It runs even when the
         ' failure came before the port was opened.

@@ -493,7 +493,7 @@ Partial Public Class Form1
         polishstr = polishIni.GetString("Language", "Resetlowtemp", "no data")
         Button44.Text = polishstr
         polishstr = polishIni.GetString("Language", "Temperaturealarm", "no data")
-        Button44.Text = polishstr
+        CheckBox47.Text = polishstr
         polishstr = polishIni.GetString("Language", "Lowtemp", "no data")
         Label88.Text = polishstr
         polishstr = polishIni.GetString("Language", "Hightemp", "no data")
@@ -779,11 +779,13 @@ Partial Public Class Form1
         ' to this command's reply.
         rx = ""
         ' A reply ends with byte 26 (ASCII SUB). Reading goes on until that byte arrives, however
-        ' long the reply is. A reply without it keeps this loop running.
+        ' long the reply is, as long as each byte comes within ReadTimeout.
         Do While Not Data(0) = 26
-            ' Spins with no time limit until at least one byte is waiting. ReadTimeout is never
-            ' reached here, because Read is called only once data is present.
+            ' Waits for the next byte at most ReadTimeout. A controller that stays silent raises a
+            ' timeout, which ends at L0 like any other port failure.
+            Dim waitUntil As Date = Now.AddMilliseconds(SerialPort1.ReadTimeout)
             Do Until SerialPort1.BytesToRead > 0
+                If Now > waitUntil Then Throw New TimeoutException()
             Loop
 
             ' Reads a single byte so the terminator is seen the moment it arrives. Bytes sent

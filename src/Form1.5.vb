@@ -135,7 +135,7 @@ err:    MsgBox(Err.Description)
 
     Public Sub convert_time_int2(ByVal czas As String) 'convert 8.15 to integer 495
         On Error GoTo err
-        Dim godz As Integer = Val(Mid(czas, 3, 5))
+        Dim godz As Integer = Int(Val(czas))
         Dim min As Integer = Val(Strings.Right(czas, 2))
         int_time = 60 * godz + min
         RTB1.Text = godz & " time:" & int_time
@@ -251,10 +251,10 @@ err:    MsgBox(Err.Description)
         Else
             Dim fs As New FileStream(str_filename, FileMode.Open, FileAccess.Read)
             Dim br As New BinaryReader(fs)
-            ' Bin holds 64001 bytes, so the file plus its padding must fit in that.
+            ' Bin holds 64129 bytes, so a file of up to 64000 bytes plus its padding fits in it.
             Dim Buffer(64000) As Byte ' Maximum file size is 64000 bytes
             Dim str(1024) As String
-            Dim Bin(64000) As Byte
+            Dim Bin(64128) As Byte
             Dim bufer(128) As Byte
             Dim iii As Long
             Dim recing As Object
@@ -303,10 +303,12 @@ err:    MsgBox(Err.Description)
                 RTB1.Text = RTB1.Text + "Sending RESET request to communication port... " + SerialPort1.PortName + Chr(13)
                 RTB1.Refresh()
                 write("#100" + Chr(13))
-                ' Spins on the UI thread until rx equals "Resetting...", and nothing else ends the
-                ' wait. Option Compare Text makes the match case-insensitive.
-                Do While (Not rx = "Resetting...")
-                Loop
+                ' write() has left the whole reply in rx. Any reply other than "Resetting..." ends
+                ' the upload here. Option Compare Text makes the match case-insensitive.
+                If Not rx = "Resetting..." Then
+                    RTB1.Text = RTB1.Text + "The doser did not reset. Firmware update cancelled." + Chr(13)
+                    Exit Sub
+                End If
 
                 RTB1.Text = RTB1.Text + "Device resetted, firmware update in progress...     Used file - " + str_filename + "  Please wait..." + Chr(13)
                 RTB1.Refresh()
@@ -471,6 +473,7 @@ err:    MsgBox(Err.Description)
             write("#2" & Chr(13) & 1660 & Chr(13) & 0 & Chr(13)) 'leave flash
             write("#100" + Chr(13))
         Else
+            write("#2" & Chr(13) & 1660 & Chr(13) & 0 & Chr(13)) 'leave flash
             RTB1.Text = RTB1.Text + "Cancelled." + Chr(13)
             RTB1.Refresh()
         End If

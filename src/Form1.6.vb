@@ -453,10 +453,9 @@ Partial Public Class Form1
         RTB1.Text = "Manual Override light test"
         statustx()
         write("#202" & vbCr)
-        ' This loops until rx equals "Resetting..." and has no timeout. Option Compare Text makes
+        ' write() has left the whole reply in rx, so it is checked once. Option Compare Text makes
         ' the match ignore case.
-        Do
-        Loop Until rx = "Resetting..."
+        If Not rx = "Resetting..." Then RTB1.Text = RTB1.Text & " - no answer"
 
     End Sub
     Private Sub Button13_Click(sender As Object, e As EventArgs)

@@ -39,16 +39,17 @@ Partial Public Class Form1
         SaveFileDialog1.CheckPathExists = True
         SaveFileDialog1.Title = "Save PAR scenario "
         ' The dialog result is not checked. On cancel FileName is empty, the write throws, and the
-        ' empty Catch ends the handler with nothing saved.
+        ' message tells the user that nothing was saved.
         SaveFileDialog1.ShowDialog(Me)
         Try
-            Dim sw As StreamWriter = System.IO.File.AppendText(SaveFileDialog1.FileName)
+            Dim sw As StreamWriter = System.IO.File.CreateText(SaveFileDialog1.FileName)
             ' The file holds RTF markup, not the bare list. The load handlers assign it back
             ' through Rtf, and the send handlers read Text.
             sw.Write(RichTextBox1.Rtf)
             sw.Flush()
             sw.Close()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -72,9 +73,11 @@ Partial Public Class Form1
             ' inside the Try.
             OpenFileDialog1.OpenFile().Close()
             srd = System.IO.File.OpenText(OpenFileDialog1.FileName)
-            RichTextBox1.Rtf = srd.ReadToEnd
-            srd.Close()
+            Using srd
+                RichTextBox1.Rtf = srd.ReadToEnd
+            End Using
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
         RichTextBox1.Update()
     End Sub
@@ -121,7 +124,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Button27_Click_2(sender As System.Object, e As System.EventArgs)
         Dim addr As Integer
-        Dim n As Byte
+        Dim n As Integer
         Dim i As Integer
         Dim w As String
         Dim teststring = RichTextBox1.Text
@@ -138,10 +141,9 @@ Partial Public Class Form1
         Next
         ReDim Preserve SplitByComma(i)
         addr = 0
-        VProgressBar1.Maximum = SplitByComma.Length - 1
+        VProgressBar1.Maximum = Math.Max(0, SplitByComma.Length - 1)
         VProgressBar1.Minimum = 0
-        ' n is a Byte, so more than 256 values make the loop counter overflow. The 161 values from
-        ' a 32 to 352 read fit.
+        ' An empty list skips the loop; the bar's Maximum stays at 0, as a negative one throws.
         For n = 0 To SplitByComma.Length - 1
             VProgressBar1.Value = n
             VProgressBar1.Update()
@@ -450,9 +452,11 @@ err:
         Try
             OpenFileDialog1.OpenFile().Close()
             srd = System.IO.File.OpenText(OpenFileDialog1.FileName)
-            RichTextBox1.Rtf = srd.ReadToEnd
-            srd.Close()
+            Using srd
+                RichTextBox1.Rtf = srd.ReadToEnd
+            End Using
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
         RichTextBox1.Update()
     End Sub
@@ -460,7 +464,7 @@ err:
 
     Private Sub Button44_Click(sender As System.Object, e As System.EventArgs)
         Dim addr As Integer
-        Dim n As Byte
+        Dim n As Integer
         Dim i As Integer
         Dim w As String
         Dim teststring = RichTextBox1.Text
@@ -475,10 +479,10 @@ err:
         Next
         ReDim Preserve SplitByComma(i)
         addr = 0
-        VProgressBar1.Maximum = SplitByComma.Length - 1
+        VProgressBar1.Maximum = Math.Max(0, SplitByComma.Length - 1)
         VProgressBar1.Minimum = 0
-        ' Same limit as Button27_Click_2. A 32 to 832 read from Button46_Click yields 401 values,
-        ' more than the Byte counter allows.
+        ' Same loop as Button27_Click_2, for the 401 values of a 32 to 832 read from
+        ' Button46_Click.
         For n = 0 To SplitByComma.Length - 1
             VProgressBar1.Value = n
             VProgressBar1.Update()
@@ -518,11 +522,12 @@ err:
         SaveFileDialog1.Title = "Save PAR scenario "
         SaveFileDialog1.ShowDialog(Me)
         Try
-            Dim sw As StreamWriter = System.IO.File.AppendText(SaveFileDialog1.FileName)
+            Dim sw As StreamWriter = System.IO.File.CreateText(SaveFileDialog1.FileName)
             sw.Write(RichTextBox1.Rtf)
             sw.Flush()
             sw.Close()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -745,16 +750,16 @@ err:
     End Sub
 
     Private Sub CheckBox3_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox3.CheckedChanged
-        ' Sends 1 on both ticking and unticking, as long as the box is enabled.
+        ' Sends 1 on ticking and 0 on unticking, as long as the box is enabled.
         If CheckBox3.Enabled = True Then
-            write("#2" & vbCr & 970 & vbCr & 1 & vbCr)
+            write("#2" & vbCr & 970 & vbCr & If(CheckBox3.Checked, 1, 0) & vbCr)
         End If
     End Sub
 
     Private Sub Button99_Click(sender As System.Object, e As System.EventArgs) Handles Button99.Click
         write("#2" & vbCr & 970 & vbCr & 0 & vbCr)
         ' If the box was ticked, clearing it raises CheckedChanged. While CheckBox3 is enabled,
-        ' that handler writes 1 to address 970 right after the 0 above.
+        ' that handler writes the same 0 to address 970 again.
         CheckBox3.Checked = False
     End Sub
 

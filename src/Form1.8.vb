@@ -54,20 +54,22 @@ Backup:     VProgressBar1a.Value = kk
 
         Try
 
-            ' If the dialog is cancelled, FileName is empty and CreateText throws. The exception
-            ' is swallowed and nothing is written. An existing file of the same name is replaced.
+            ' If the dialog is cancelled, FileName is empty and CreateText throws; the message
+            ' tells the user that nothing was written. An existing file of the same name is
+            ' replaced.
             backupfile = File.CreateText(O_backup.FileName)
             backupfile.Write(RichTextBox5.Rtf)
             backupfile.Flush()
+            backupfile.Close()
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
         write("#2" & vbCr & 1660 & vbCr & 0 & vbCr)
 
         ' The form closes whether or not the file was written, so the values read above are kept
-        ' only in the file.
+        ' only in the file; a failed write is reported above first.
         Me.Close()
 
     End Sub
@@ -89,13 +91,17 @@ Backup:     VProgressBar1a.Value = kk
 
         O_backupr.ShowDialog(Me)
         Try
-            O_backupr.OpenFile()
+            O_backupr.OpenFile().Close()
             configfile = File.OpenText(O_backupr.FileName)
             ' The file holds RichTextBox5's RTF, so loading it through Rtf gives back the comma
             ' list in Text.
-            RichTextBox5.Rtf = configfile.ReadToEnd()
+            Using configfile
+                RichTextBox5.Rtf = configfile.ReadToEnd()
+            End Using
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+            write("#2" & vbCr & 1660 & vbCr & 0 & vbCr)
+            Exit Sub
         End Try
 
         RichTextBox5.Update()
@@ -124,12 +130,12 @@ Backup:     VProgressBar1a.Value = kk
         Dim x As Integer
         x = 0
 
-        VProgressBar1a.Maximum = 610
+        VProgressBar1a.Maximum = 611
         VProgressBar1a.Minimum = 0
-        ' Word kk goes to address 2*kk+2, so words 0..610 go to addresses 2..1222. The file must
-        ' hold at least 611 non-empty values, otherwise words(kk) throws. If the file did not
-        ' load, RichTextBox5 is empty and words(0) throws.
-        For kk = 0 To 610 Step 1
+        ' Word kk goes to address 2*kk+2, so words 0..611 go to addresses 2..1224, the 612 values
+        ' the backup reads. The file must hold at least 612 non-empty values, otherwise words(kk)
+        ' throws.
+        For kk = 0 To 611 Step 1
 Restore_backup: VProgressBar1a.Value = kk
             VProgressBar1a.Update()
 
@@ -261,7 +267,7 @@ Restore_backup: VProgressBar1a.Value = kk
         RTB1.Text = RTB1.Text & "Export settings in progress. Please wait.." & vbCr
         RTB1.Refresh()
 
-        RichTextBox1.Clear()
+        RichTextBox5.Clear()
 
         VProgressBar1a.Minimum = 2
         VProgressBar1a.Maximum = 1224
@@ -293,12 +299,13 @@ Restore_backup: VProgressBar1a.Value = kk
 
         Try
 
-            backupfile = File.AppendText(O_backup.FileName)
+            backupfile = File.CreateText(O_backup.FileName)
             backupfile.Write(RichTextBox5.Rtf)
             backupfile.Flush()
+            backupfile.Close()
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
         Me.Close()
@@ -319,11 +326,14 @@ Restore_backup: VProgressBar1a.Value = kk
 
         O_backupr.ShowDialog(Me)
         Try
-            O_backupr.OpenFile()
+            O_backupr.OpenFile().Close()
             configfile = File.OpenText(O_backupr.FileName)
-            RichTextBox5.Rtf = configfile.ReadToEnd()
+            Using configfile
+                RichTextBox5.Rtf = configfile.ReadToEnd()
+            End Using
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
 
         RichTextBox5.Update()
@@ -349,11 +359,11 @@ Restore_backup: VProgressBar1a.Value = kk
         Dim x As Integer
         x = 0
 
-        VProgressBar1a.Maximum = 510
+        VProgressBar1a.Maximum = 511
         VProgressBar1a.Minimum = 0
-        ' Word kk goes to address 2*kk+2, so words 0..510 go to addresses 2..1022. At least 511
-        ' values must be present.
-        For kk = 0 To 510 Step 1
+        ' Word kk goes to address 2*kk+2, so words 0..511 go to addresses 2..1024, the 512 values
+        ' the export reads. At least 512 values must be present.
+        For kk = 0 To 511 Step 1
             VProgressBar1a.Value = kk
             VProgressBar1a.Update()
 
@@ -582,21 +592,21 @@ Restore_backup: VProgressBar1a.Value = kk
 
         ProgressBar5.Maximum = 2700
         ProgressBar5.Minimum = 0
-        ' Only the upper end is clamped. A negative product from a future date, or from 1102
-        ' holding less than 1100, reaches Value, which rejects anything below Minimum.
-        If t1_step > ProgressBar5.Maximum Then ProgressBar5.Value = 2700 Else ProgressBar5.Value = t1_step
+        ' Both ends are clamped: a negative product from a future date, or from 1102 holding less
+        ' than 1100, shows as 0, since Value rejects anything below Minimum.
+        If t1_step > ProgressBar5.Maximum Then ProgressBar5.Value = 2700 Else ProgressBar5.Value = Math.Max(0, t1_step)
 
         ProgressBar2.Maximum = 2700
         ProgressBar2.Minimum = 0
-        If t2_step > ProgressBar2.Maximum Then ProgressBar2.Value = 2700 Else ProgressBar2.Value = t2_step
+        If t2_step > ProgressBar2.Maximum Then ProgressBar2.Value = 2700 Else ProgressBar2.Value = Math.Max(0, t2_step)
 
         ProgressBar3.Maximum = 2700
         ProgressBar3.Minimum = 0
-        If t3_step > ProgressBar3.Maximum Then ProgressBar3.Value = 2700 Else ProgressBar3.Value = t3_step
+        If t3_step > ProgressBar3.Maximum Then ProgressBar3.Value = 2700 Else ProgressBar3.Value = Math.Max(0, t3_step)
 
         ProgressBar4.Maximum = 2700
         ProgressBar4.Minimum = 0
-        If t4_step > ProgressBar4.Maximum Then ProgressBar4.Value = 2700 Else ProgressBar4.Value = t4_step
+        If t4_step > ProgressBar4.Maximum Then ProgressBar4.Value = 2700 Else ProgressBar4.Value = Math.Max(0, t4_step)
 
         ProgressBar5.Refresh()
         ProgressBar2.Refresh()

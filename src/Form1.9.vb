@@ -194,56 +194,56 @@ Partial Public Class Form1
         If zax1 > ProgressBar5.Maximum Then
             ProgressBar5.Value = 2700
         Else
-            ProgressBar5.Value = (zax1)
+            ProgressBar5.Value = Math.Max(0, zax1)
         End If
         ProgressBar2.Maximum = 2700
         ProgressBar2.Minimum = 0
         If (zax2) > ProgressBar2.Maximum Then
             ProgressBar2.Value = 2700
         Else
-            ProgressBar2.Value = (zax2)
+            ProgressBar2.Value = Math.Max(0, zax2)
         End If
         ProgressBar3.Maximum = 2700
         ProgressBar3.Minimum = 0
         If (zax3) > ProgressBar3.Maximum Then
             ProgressBar3.Value = 2700
         Else
-            ProgressBar3.Value = (zax3)
+            ProgressBar3.Value = Math.Max(0, zax3)
         End If
         ProgressBar4.Maximum = 2700
         ProgressBar4.Minimum = 0
         If (zax4) > ProgressBar4.Maximum Then
             ProgressBar4.Value = 2700
         Else
-            ProgressBar4.Value = (zax4)
+            ProgressBar4.Value = Math.Max(0, zax4)
         End If
         ProgressBar6.Maximum = 2700
         ProgressBar6.Minimum = 0
         If (zax5) > ProgressBar6.Maximum Then
             ProgressBar6.Value = 2700
         Else
-            ProgressBar6.Value = (zax5)
+            ProgressBar6.Value = Math.Max(0, zax5)
         End If
         ProgressBar7.Maximum = 2700
         ProgressBar7.Minimum = 0
         If (zax6) > ProgressBar7.Maximum Then
             ProgressBar7.Value = 2700
         Else
-            ProgressBar7.Value = (zax6)
+            ProgressBar7.Value = Math.Max(0, zax6)
         End If
         ProgressBar8.Maximum = 2700
         ProgressBar8.Minimum = 0
         If (zax7) > ProgressBar8.Maximum Then
             ProgressBar8.Value = 2700
         Else
-            ProgressBar8.Value = (zax7)
+            ProgressBar8.Value = Math.Max(0, zax7)
         End If
         ProgressBar9.Maximum = 2700
         ProgressBar9.Minimum = 0
         If (zax8) > ProgressBar9.Maximum Then
             ProgressBar9.Value = 2700
         Else
-            ProgressBar9.Value = (zax8)
+            ProgressBar9.Value = Math.Max(0, zax8)
         End If
 
         ProgressBar5.Refresh()

@@ -33,6 +33,21 @@ Public Class AwcTests
     End Sub
 
     <Fact>
+    Public Sub UnsetRatesAndAFullTankAreReadWithoutStopping()
+        FirstStart()
+        Dim form As Form1 = Connect(doser)
+        WriteRegister(form, 94, 0)
+        WriteRegister(form, 90, 0)
+        Click(form.Button66)
+        Assert.Equal("0", doser.Register(1660))
+        form.NumericUpDown31.Value = form.NumericUpDown31.Maximum
+        form.NumericUpDown32.Value = 70
+        Assert.Equal(form.NumericUpDown31.Maximum, form.NumericUpDown31.Value)
+        Assert.Equal(FormatNumber(10, 2), form.Label226.Text)
+        form.Close()
+    End Sub
+
+    <Fact>
     Public Sub DcPumpCalibrationShowsTheRunTimeAndEachTestNamesItsPump()
         FirstStart()
         Dim form As Form1 = Connect(doser)

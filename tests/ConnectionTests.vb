@@ -45,6 +45,21 @@ Public Class ConnectionTests
     End Sub
 
     <Fact>
+    Public Sub SilentDoserDisconnectsAndReadSettingsThenAsksToConnect()
+        FirstStart()
+        Dim form As Form1 = Connect(doser)
+        doser.Silence()
+        form.TextBox11.Text = "654"
+        ClickAnswering(form.Button45, Nothing)
+        Assert.Equal({"Connection attempt error."}, Messages)
+        Assert.Equal("Disconnected.", form.TSL2.Text)
+        Assert.False(form.SerialPort1.IsOpen)
+        ClickAnswering(form.Button113, Nothing)
+        Assert.Equal("Connect first!", form.RTB1.Text)
+        form.Close()
+    End Sub
+
+    <Fact>
     Public Sub EmergencyConnectOpensThePortWithoutQueries()
         FirstStart()
         Dim form As Form1 = StartForm()

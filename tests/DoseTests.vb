@@ -30,6 +30,28 @@ Public Class DoseTests
     End Sub
 
     <Fact>
+    Public Sub ReadShowsAStoredAmountBeyondTheSpinnerAtItsLimit()
+        FirstStart()
+        Dim form As Form1 = Connect(doser)
+        WriteRegister(form, 150, 70000)
+        Click(form.Button35)
+        Assert.Equal(form.NumericUpDown2.Maximum, form.NumericUpDown2.Value)
+        Assert.Contains("Data loaded", form.RTB1.Text)
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ReadSettingsCountsNoDosesLeftForAZeroDose()
+        FirstStart()
+        Dim form As Form1 = Connect(doser)
+        WriteRegister(form, 150, 0)
+        Click(form.Button113)
+        Assert.Equal("0", form.Label134.Text)
+        Assert.Contains("Refreshing finished", form.RTB1.Text)
+        form.Close()
+    End Sub
+
+    <Fact>
     Public Sub ReadSettingsShowsElevenDosesPerDay()
         FirstStart()
         Dim form As Form1 = Connect(doser)

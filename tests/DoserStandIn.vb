@@ -38,6 +38,11 @@ Public Class DoserStandIn
         Return Nothing
     End Function
 
+    ''' <summary>Stops the stand-in, so that it stays silent like an unplugged or hung doser.</summary>
+    Public Sub Silence()
+        Process.Start("kill", "-STOP " & socat.Id).WaitForExit()
+    End Sub
+
     Public Function StateFile(ByVal name As String) As String
         Return Path.Combine(State, name)
     End Function

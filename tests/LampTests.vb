@@ -22,6 +22,36 @@ Public Class LampTests
     End Sub
 
     <Fact>
+    Public Sub TubeLifeBarsStayEmptyWhenTheLampCountsBackwards()
+        FirstStart()
+        Dim form As Form1 = Connect(doser)
+        ' 1102 below 1100 gives a negative rate.
+        WriteRegister(form, 1100, 120)
+        Click(form.Button51)
+        Assert.Equal(0, form.ProgressBar5.Value)
+        Click(form.Button10)
+        Assert.Equal(0, form.ProgressBar5.Value)
+        form.DateTimePicker32.Value = New Date(2020, 5, 6)
+        Click(form.Button58)
+        Assert.Equal(0, form.ProgressBar18.Value)
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub OverrideIsOnWhileTickedAndOffAfterReset()
+        FirstStart()
+        Dim form As Form1 = Connect(doser)
+        form.CheckBox3.Checked = True
+        Assert.Equal("1", doser.Register(970))
+        form.CheckBox3.Checked = False
+        Assert.Equal("0", doser.Register(970))
+        form.CheckBox3.Checked = True
+        Click(form.Button99)
+        Assert.Equal("0", doser.Register(970))
+        form.Close()
+    End Sub
+
+    <Fact>
     Public Sub ParTableBecomesACommaList()
         FirstStart()
         Dim form As Form1 = StartForm()

@@ -24,6 +24,15 @@ Public Class ManualAndLiquidTests
     Public Sub ManualDoseUsesTheStoredCalibration()
         FirstStart()
         Dim form As Form1 = Connect(doser)
+        ' With no pump chosen, a number left in the last reply is not taken as a calibration.
+        WriteRegister(form, 700, 250)
+        form.TextBox11.Text = "700"
+        Click(form.Button45)
+        form.ComboBox38.SelectedIndex = -1
+        Click(form.Button83)
+        Assert.Null(doser.Register(510))
+        Assert.Null(doser.Register(514))
+
         form.ComboBox38.SelectedIndex = 1
         form.NumericUpDown38.Value = 5D
         Click(form.Button83)
@@ -62,12 +71,13 @@ Public Class ManualAndLiquidTests
         Click(form.Button105)
         Assert.Equal("99", doser.Register(80))
         Assert.Contains("pump1=Calcium", IO.File.ReadAllText(doser.StateFile("names.txt")))
-        For Each label As Label In {form.Label159, form.Label247, form.Label288, form.Label311}
+        For Each label As Control In {form.Label159, form.Label247, form.Label288, form.Label311, form.CheckBox6}
             Assert.Equal("Calcium", label.Text)
         Next
         form.Close()
         form = StartForm()
         Assert.Equal("Calcium", form.Label159.Text)
+        Assert.Equal("Calcium", form.CheckBox6.Text)
         Assert.Equal("Calcium", form.Label247.Text)
         form.Close()
     End Sub

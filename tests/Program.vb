@@ -55,14 +55,20 @@ Friend Module Program
         Pump()
     End Sub
 
+    ''' <summary>The texts of the message boxes that ClickAnswering answered, in order.</summary>
+    Friend ReadOnly Messages As New List(Of String)
+    Private answered As Form
+
     ''' <summary>
-    ''' Clicks the control and answers the file dialog it opens with the path, from a timer started
-    ''' before the click; the next tick answers the question whether to replace the file.
+    ''' Clicks the control and answers the file dialog it opens with the path (Nothing cancels it),
+    ''' from a timer started before the click; later ticks answer each message box, such as the
+    ''' question whether to replace the file, with its default button and keep its text.
     ''' </summary>
     Friend Sub ClickAnswering(ByVal button As Control, ByVal path As String)
         ' Mono's file dialog opens on the desktop folder and refuses every name while it is missing.
         Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
-        Dim answer As New Timer With {.Interval = 300}
+        Messages.Clear()
+        Dim answer As New Timer With {.Interval = 200}
         AddHandler answer.Tick, Sub() AnswerDialog(path)
         answer.Start()
         Click(button)
@@ -71,11 +77,21 @@ Friend Module Program
 
     Private Sub AnswerDialog(ByVal path As String)
         Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.AcceptButton IsNot Nothing)
-        If dialog Is Nothing Then Return
-        For Each box As ComboBox In AllControls(dialog).OfType(Of ComboBox)()
-            If box.DropDownStyle = ComboBoxStyle.DropDown Then box.Text = path
-        Next
-        dialog.BeginInvoke(New MethodInvoker(AddressOf dialog.AcceptButton.PerformClick))
+        If dialog Is Nothing OrElse dialog Is answered Then Return
+        answered = dialog
+        ' Under Mono a message box is a Form that keeps its text in this field.
+        Dim text As Reflection.FieldInfo = dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim choice As IButtonControl = dialog.AcceptButton
+        If text IsNot Nothing Then
+            Messages.Add(CStr(text.GetValue(dialog)))
+        ElseIf path Is Nothing Then
+            choice = dialog.CancelButton
+        Else
+            For Each box As ComboBox In AllControls(dialog).OfType(Of ComboBox)()
+                If box.DropDownStyle = ComboBoxStyle.DropDown Then box.Text = path
+            Next
+        End If
+        dialog.BeginInvoke(New MethodInvoker(AddressOf choice.PerformClick))
     End Sub
 
     Private Iterator Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)

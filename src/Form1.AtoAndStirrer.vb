@@ -14,8 +14,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Button114_Click(sender As Object, e As EventArgs) Handles Button114.Click
         Dim valf As Decimal
-        Dim CString, CString1 As Decimal
-        Dim FString, FString1 As Decimal
+        Dim celsius, celsius1 As Decimal
+        Dim fahrenheit, fahrenheit1 As Decimal
         Dim i As Integer
         If SerialPort1.IsOpen = True Then
             write("#4" & vbCr)
@@ -34,17 +34,17 @@ Partial Public Class Form1
                         Label42.Text = valf & "ºC"
 
                         write("#28" & vbCr)
-                        CString = Val(rx)
-                        CString = CString / 10
-                        Label28.Text = CString & "ºC"
+                        celsius = Val(rx)
+                        celsius = celsius / 10
+                        Label28.Text = celsius & "ºC"
                         Label42.Refresh()
                         Label28.Update()
 
                         write("#29" & vbCr)
-                        CString1 = Val(rx)
-                        CString1 = CString1 / 10
+                        celsius1 = Val(rx)
+                        celsius1 = celsius1 / 10
 
-                        Label87.Text = CString1 & "ºC"
+                        Label87.Text = celsius1 & "ºC"
                         Label87.Refresh()
                         Label87.Update()
                         Label42.Update()
@@ -59,21 +59,21 @@ Partial Public Class Form1
                     Label42.Text = FormatNumber(valf, 1)
                     Label42.Text = Label42.Text & "ºF"
                     write("#28" & vbCr)
-                    FString = Val(rx)
-                    FString = FString / 10
-                    FString = (FString * 9) / 5
-                    FString = FString + 32
+                    fahrenheit = Val(rx)
+                    fahrenheit = fahrenheit / 10
+                    fahrenheit = (fahrenheit * 9) / 5
+                    fahrenheit = fahrenheit + 32
 
-                    Label28.Text = FormatNumber(FString, 1)
+                    Label28.Text = FormatNumber(fahrenheit, 1)
                     Label28.Text = Label28.Text & "ºF"
                     Label28.Update()
 
                     write("#29" & vbCr)
-                    FString1 = Val(rx)
-                    FString1 = FString1 / 10
-                    FString1 = (FString1 * 9) / 5
-                    FString1 = FString1 + 32
-                    Label87.Text = FormatNumber(FString1, 1)
+                    fahrenheit1 = Val(rx)
+                    fahrenheit1 = fahrenheit1 / 10
+                    fahrenheit1 = (fahrenheit1 * 9) / 5
+                    fahrenheit1 = fahrenheit1 + 32
+                    Label87.Text = FormatNumber(fahrenheit1, 1)
                     Label87.Text = Label87.Text & "ºF"
                     Label87.Refresh()
                     Label87.Update()
@@ -142,7 +142,7 @@ Partial Public Class Form1
     Private Sub Button117_Click(sender As Object, e As EventArgs) Handles Button117.Click
         Dim savval As Integer
         Dim savval2 As Integer
-        Dim tha As Integer
+        Dim timeMinutes As Integer
 
         ' deactivate analog state
 
@@ -213,29 +213,29 @@ Partial Public Class Form1
 
         write("#1" & vbCr & "572" & vbCr)
 
-        tha = Val(rx)
-        convert_int_time(tha)
+        timeMinutes = Val(rx)
+        convert_int_time(timeMinutes)
         DateTimePicker11.Text = str_time
         DateTimePicker11.Update()
 
         write("#1" & vbCr & "574" & vbCr)
 
-        tha = Val(rx)
-        convert_int_time(tha)
+        timeMinutes = Val(rx)
+        convert_int_time(timeMinutes)
         DateTimePicker29.Text = str_time
         DateTimePicker29.Update()
 
         write("#1" & vbCr & "1700" & vbCr)
 
-        tha = Val(rx)
-        convert_int_time(tha)
+        timeMinutes = Val(rx)
+        convert_int_time(timeMinutes)
         DateTimePicker35.Text = str_time
         DateTimePicker35.Update()
 
         write("#1" & vbCr & "1702" & vbCr)
 
-        tha = Val(rx)
-        convert_int_time(tha)
+        timeMinutes = Val(rx)
+        convert_int_time(timeMinutes)
         DateTimePicker34.Text = str_time
         DateTimePicker34.Update()
 
@@ -574,17 +574,17 @@ Partial Public Class Form1
     Private Sub Button133_Click(sender As Object, e As EventArgs) Handles Button133.Click
         Dim savval As String
         Dim savval2 As String
-        Dim tha As String
+        Dim stirrerModel As String
 
         write("#1" & vbCr & "930" & vbCr)
 
-        ' tha is a String, so the Case tests compare it as a number, and "0" and "1" still match.
-        tha = Val(rx)
+        ' stirrerModel is a String, so the Case tests compare it as a number, and "0" and "1" still match.
+        stirrerModel = Val(rx)
 
         ' The device value and the list index are inverted: 1 selects item 0 and 0 selects item 1,
         ' matching what Button132 writes to address 930. Any other reply leaves the selection as
         ' it was.
-        Select Case tha
+        Select Case stirrerModel
             Case 0
                 ComboBox43.SelectedIndex = 1
             Case 1

@@ -161,9 +161,9 @@ Partial Public Class Form1
     Private Sub Button67_Click_3(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button67.Click
         Dim strg As String
         Dim num As Byte
-        Dim floatv As Integer
-        Dim testtool As Integer
-        Dim float As String
+        Dim addr As Integer
+        Dim addr2 As Integer
+        Dim strVal As String
         Dim coolbleeddrop As Byte
         Dim i As Integer
         Dim j As Byte
@@ -185,10 +185,10 @@ Partial Public Class Form1
         If CheckBox51.Checked = True Then
             write("#2" & vbCr & 70 & vbCr & 1 & vbCr)
             write("#2" & vbCr & 92 & vbCr & 0 & vbCr)
-            floatv = 450
+            addr = 450
 
             int_time = 50
-            write("#2" & vbCr & floatv & vbCr & int_time & vbCr)
+            write("#2" & vbCr & addr & vbCr & int_time & vbCr)
 
             num = 1
             ' This writes 24 entries to addresses 450 through 496 in steps of 2, with values 50,
@@ -200,9 +200,9 @@ Partial Public Class Form1
 
                 End If
 
-                floatv = floatv + 2
+                addr = addr + 2
 
-                write("#2" & vbCr & floatv & vbCr & int_time & vbCr)
+                write("#2" & vbCr & addr & vbCr & int_time & vbCr)
                 num = num + 1
             Loop Until num >= 24
             CheckBox39.Enabled = False
@@ -220,10 +220,10 @@ Partial Public Class Form1
 
             write("#2" & vbCr & 70 & vbCr & 0 & vbCr)
             write("#2" & vbCr & 92 & vbCr & 1 & vbCr)
-            testtool = 450
+            addr2 = 450
 
             int_time = 50
-            write("#2" & vbCr & testtool & vbCr & int_time & vbCr)
+            write("#2" & vbCr & addr2 & vbCr & int_time & vbCr)
 
             j = 1
             Do
@@ -233,15 +233,14 @@ Partial Public Class Form1
 
                 End If
 
-                testtool = testtool + 2
+                addr2 = addr2 + 2
 
-                write("#2" & vbCr & testtool & vbCr & int_time & vbCr)
+                write("#2" & vbCr & addr2 & vbCr & int_time & vbCr)
                 j = j + 1
             Loop Until j >= 24
 
             strg = NumericUpDown50.Value
             If (strg > 0) Then
-                strg = strg
                 strg = strg * 2
 
                 ' The Integer assignment rounds to nearest, with ties going to even. A spinner
@@ -253,7 +252,6 @@ Partial Public Class Form1
             End If
             strg = NumericUpDown51.Value
             If (strg > 0) Then
-                strg = strg
                 strg = strg * 2
                 i = 60000 / strg
                 Label221.Text = NumericUpDown51.Value * 2
@@ -265,12 +263,12 @@ Partial Public Class Form1
 
             write("#2" & vbCr & 70 & vbCr & 0 & vbCr)
             write("#2" & vbCr & 92 & vbCr & 0 & vbCr)
-            floatv = 450
+            addr = 450
 
             ' Here all 24 entries from 450 to 496 are written as 0. int_time still advances and
             ' ends at 540 after wrapping once.
             int_time = 600
-            write("#2" & vbCr & floatv & vbCr & 0 & vbCr)
+            write("#2" & vbCr & addr & vbCr & 0 & vbCr)
 
             num = 1
             Do
@@ -280,9 +278,9 @@ Partial Public Class Form1
 
                 End If
 
-                floatv = floatv + 2
+                addr = addr + 2
 
-                write("#2" & vbCr & floatv & vbCr & 0 & vbCr)
+                write("#2" & vbCr & addr & vbCr & 0 & vbCr)
                 num = num + 1
             Loop Until num >= 24
 
@@ -463,7 +461,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button83_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button83.Click
-        Dim testn As String
+        Dim amount As String
         Dim multvalue As String
         ' Indexes 0 to 4 select addresses 140 to 148 in steps of 2. With no selection, nothing is
         ' requested or written.
@@ -483,12 +481,12 @@ Partial Public Class Form1
                 Exit Sub
 
         End Select
-        Dim tt As String
+        Dim calValue As String
         ' The shown value is raw / 100, so raw 250 shows 2.5. A raw 0 becomes "0", which the check
         ' below treats as uncalibrated.
-        tt = Val(rx)
-        tt = tt / 100.0
-        Label208.Text = tt
+        calValue = Val(rx)
+        calValue = calValue / 100.0
+        Label208.Text = calValue
 
 
         Label208.Update()
@@ -508,13 +506,12 @@ Partial Public Class Form1
             multvalue = Label208.Text
 
             multvalue = multvalue * 100
-            testn = NumericUpDown38.Value
-            testn = testn
+            amount = NumericUpDown38.Value
 
 
             ' This is calibration times amount, for example 2.5 * 100 * 4 = 1000, which is sent to
             ' address 514.
-            multvalue = multvalue * testn
+            multvalue = multvalue * amount
             ' Address 512 gets the selected index plus one, a value from 1 to 5.
             Select Case ComboBox38.SelectedIndex
 

@@ -182,8 +182,8 @@ Restore_backup: VProgressBar1a.Value = kk
     Private Sub Button70_Click(sender As System.Object, e As System.EventArgs)
         Dim b8 As Byte
         Dim b9 As Byte
-        Dim boo As Byte
-        Dim boo2 As Byte
+        Dim modeValue As Byte
+        Dim checkedFlag As Byte
 
         write("#1" & vbCr & "936" & vbCr)
         ' Val returns a Double. Storing it in a Byte rounds it and throws outside 0..255. The
@@ -208,20 +208,20 @@ Restore_backup: VProgressBar1a.Value = kk
         Label98.Text = TrackBar2.Value
 
         write("#1" & vbCr & "968" & vbCr)
-        boo = Val(rx)
-        NumericUpDown22.Value = boo
+        modeValue = Val(rx)
+        NumericUpDown22.Value = modeValue
 
         ' Setting SelectedIndex raises ComboBox5_SelectedIndexChanged, which sets NumericUpDown22
-        ' to 0 or 1 and enables it only for index 2. For 0 and 1 that equals boo, so the value set
+        ' to 0 or 1 and enables it only for index 2. For 0 and 1 that equals modeValue, so the value set
         ' just above survives. Any other value leaves the combo box as it was.
-        If boo = 0 Then ComboBox5.SelectedIndex = 0
-        If boo = 1 Then ComboBox5.SelectedIndex = 1
-        If boo = 2 Then ComboBox5.SelectedIndex = 2
+        If modeValue = 0 Then ComboBox5.SelectedIndex = 0
+        If modeValue = 1 Then ComboBox5.SelectedIndex = 1
+        If modeValue = 2 Then ComboBox5.SelectedIndex = 2
 
         write("#1" & vbCr & "934" & vbCr)
-        boo2 = Val(rx)
-        If boo2 = 1 Then VCheckBox2.Checked = True : VCheckBox2.Update()
-        If boo2 = 0 Then VCheckBox2.Checked = False : VCheckBox2.Update()
+        checkedFlag = Val(rx)
+        If checkedFlag = 1 Then VCheckBox2.Checked = True : VCheckBox2.Update()
+        If checkedFlag = 0 Then VCheckBox2.Checked = False : VCheckBox2.Update()
 
     End Sub
 
@@ -465,10 +465,10 @@ Restore_backup: VProgressBar1a.Value = kk
         Dim days4 As TimeSpan
 
 
-        Dim yas1 As Long
-        Dim yas2 As Long
-        Dim yas3 As Long
-        Dim yas4 As Long
+        Dim elapsed_days1 As Long
+        Dim elapsed_days2 As Long
+        Dim elapsed_days3 As Long
+        Dim elapsed_days4 As Long
         Dim x As Int32
         Dim x2 As Int32
         Dim x3 As Int32
@@ -532,25 +532,25 @@ Restore_backup: VProgressBar1a.Value = kk
         date1a = New Date(yy, 1, 1)
         ' DateDiff counts day boundaries crossed from the picker date to now. A date later than
         ' today gives a negative count.
-        yas1 = DateDiff(DateInterval.Day, timex, Now)
+        elapsed_days1 = DateDiff(DateInterval.Day, timex, Now)
         days1 = Today.Subtract(timex)
 
         timex2 = DateTimePicker18.Value
         y = 2013
         date2a = New Date(y, 1, 1)
-        yas2 = DateDiff(DateInterval.Day, timex2, Now)
+        elapsed_days2 = DateDiff(DateInterval.Day, timex2, Now)
         days2 = Today.Subtract(timex2)
 
         timex3 = DateTimePicker17.Value
         m = 2013
         date3a = New Date(m, 1, 1)
-        yas3 = DateDiff(DateInterval.Day, timex3, Now)
+        elapsed_days3 = DateDiff(DateInterval.Day, timex3, Now)
         days3 = Today.Subtract(timex3)
 
         timex4 = DateTimePicker16.Value
         d = 2013
         date4a = New Date(d, 1, 1)
-        yas4 = DateDiff(DateInterval.Day, timex4, Now)
+        elapsed_days4 = DateDiff(DateInterval.Day, timex4, Now)
         days4 = Today.Subtract(timex4)
 
 
@@ -585,10 +585,10 @@ Restore_backup: VProgressBar1a.Value = kk
 
         ' With 12 per day, 100 elapsed days give 1200, and the 2700 limit below is reached after
         ' 225 days.
-        t1_step = time_step * yas1
-        t2_step = time_step * yas2
-        t3_step = time_step * yas3
-        t4_step = time_step * yas4
+        t1_step = time_step * elapsed_days1
+        t2_step = time_step * elapsed_days2
+        t3_step = time_step * elapsed_days3
+        t4_step = time_step * elapsed_days4
 
         ProgressBar5.Maximum = 2700
         ProgressBar5.Minimum = 0

@@ -74,17 +74,17 @@ Partial Public Class Form1
         ' in range.
         VProgressBar1a.Minimum = 2
         VProgressBar1a.Maximum = 200
-        Dim Aii As Integer = 2
+        Dim addr As Integer = 2
         ' This reads addresses 2, 4, … 200, which is 100 values in all. Each value is appended to
         ' RichTextBox5 with a comma after it.
-        Do While (Aii <= 200)
-            VProgressBar1a.Value = Aii
+        Do While (addr <= 200)
+            VProgressBar1a.Value = addr
             VProgressBar1a.Refresh()
             ' The address follows the command on its own CR-terminated line. rx is read right
             ' after as the value for that address.
-            write("#1" & vbCr & Aii & vbCr)
+            write("#1" & vbCr & addr & vbCr)
             RichTextBox5.Text = RichTextBox5.Text & rx & ","
-            Aii = Aii + 2
+            addr = addr + 2
         Loop
         If Customlan = 1 Then
             Dim customini As New IniFile(My.Application.Info.DirectoryPath & "\" & "custom.ini")
@@ -140,34 +140,34 @@ Partial Public Class Form1
         open.ShowDialog(Me)
         Try
             open.OpenFile().Close()
-            Dim oNhF As StreamReader = File.OpenText(open.FileName)
-            Using oNhF
-                RichTextBox5.Rtf = oNhF.ReadToEnd()
+            Dim reader As StreamReader = File.OpenText(open.FileName)
+            Using reader
+                RichTextBox5.Rtf = reader.ReadToEnd()
             End Using
         Catch ex As Exception
             MsgBox(ex.Message)
             Exit Sub
         End Try
         RichTextBox5.Update()
-        Dim af1, newaf1, newestaf1 As String
-        Dim newaf As String()
-        newestaf1 = RichTextBox5.Text
-        af1 = RichTextBox5.Text
-        newaf = Split(af1, ",")
+        Dim backupText, fieldValue, backupTextCopy As String
+        Dim fields As String()
+        backupTextCopy = RichTextBox5.Text
+        backupText = RichTextBox5.Text
+        fields = Split(backupText, ",")
         Dim r As Integer = -1
         ' Non-empty fields are moved to the front and the array is cut to their count. This drops
         ' the empty piece left by the comma after each backup value, so "12,34," gives 12 and 34.
-        For cyclerip = 0 To newaf.Length - 1
-            If newaf(cyclerip) = "" Then
+        For cyclerip = 0 To fields.Length - 1
+            If fields(cyclerip) = "" Then
             Else
                 r = r + 1
-                newaf(r) = newaf(cyclerip)
+                fields(r) = fields(cyclerip)
             End If
         Next
-        ReDim Preserve newaf(r)
-        Dim Markinger As Integer
+        ReDim Preserve fields(r)
+        Dim addr As Integer
 
-        Markinger = 0
+        addr = 0
 
         ' The bar's range of 0 to r matches the loop counter that is used as its value.
         VProgressBar1a.Maximum = r
@@ -178,13 +178,13 @@ Partial Public Class Form1
         For cycleri As Long = 0 To r
             VProgressBar1a.Value = cycleri
             VProgressBar1a.Update()
-            newaf1 = newaf(cycleri)
-            Markinger = CInt(cycleri * 2)
-            Markinger = Markinger + 2
-            RTB1.Text = RTB1.Text & Markinger
+            fieldValue = fields(cycleri)
+            addr = CInt(cycleri * 2)
+            addr = addr + 2
+            RTB1.Text = RTB1.Text & addr
             ' The command, the address and the value each end with CR. The address keeps the same
             ' even steps from 2 used when the backup was read.
-            write("#2" & vbCr & Markinger & vbCr & newaf1 & vbCr)
+            write("#2" & vbCr & addr & vbCr & fieldValue & vbCr)
             If Customlan = 1 Then
                 Dim customini As New IniFile(My.Application.Info.DirectoryPath & "\" & "custom.ini")
                 strData = customini.GetString("Info", "Sendingbackup", "no data")

@@ -127,9 +127,9 @@ Partial Public Class Form1
         Dim n As Integer
         Dim i As Integer
         Dim w As String
-        Dim teststring = RichTextBox1.Text
+        Dim list_text = RichTextBox1.Text
         Dim SplitByComma() As String
-        SplitByComma = Split(teststring, ",")
+        SplitByComma = Split(list_text, ",")
         ' Moves the non-empty pieces to the front in order. i ends as the last kept index, or -1
         ' when none are kept, which shrinks the array to zero length and skips the send loop.
         i = -1
@@ -286,21 +286,21 @@ Partial Public Class Form1
 
         If CheckBox6.Checked = True Then
 
-            Dim hournum As Integer
+            Dim minutes As Integer
             ' convert_time_int leaves its result in int_time, and the next call overwrites it, so
             ' each result must be used before the next conversion.
             convert_time_int(DateTimePicker1.Text)
-            hournum = int_time + NumericUpDown5.Value
-            Dim hournum_dawn As Integer = hournum
+            minutes = int_time + NumericUpDown5.Value
+            Dim minutes_dawn As Integer = minutes
             ' This is set between the two conversions, so Label33 shows the first picker's
             ' int_time without the offset. Moved after the second call, it would show the dusk
             ' value.
             Label33.Text = int_time
             convert_time_int(DateTimePicker2.Text)
-            hournum = int_time + NumericUpDown5.Value
-            Dim hournum_dusk As Integer = hournum
-            Label8.Text = hournum_dawn
-            Label9.Text = hournum_dusk
+            minutes = int_time + NumericUpDown5.Value
+            Dim minutes_dusk As Integer = minutes
+            Label8.Text = minutes_dawn
+            Label9.Text = minutes_dusk
 
         End If
     End Sub
@@ -467,9 +467,9 @@ err:
         Dim n As Integer
         Dim i As Integer
         Dim w As String
-        Dim teststring = RichTextBox1.Text
+        Dim list_text = RichTextBox1.Text
         Dim SplitByComma() As String
-        SplitByComma = Split(teststring, ",")
+        SplitByComma = Split(list_text, ",")
         i = -1
         For x As Integer = 0 To SplitByComma.Length - 1
             If SplitByComma(x) <> "" Then
@@ -695,7 +695,7 @@ err:
     ''' </summary>
     Private Sub Button28_Click_1(sender As System.Object, e As System.EventArgs) Handles Button28.Click
         Dim address As Integer
-        Dim hour As Integer
+        Dim minutes As Integer
         Dim n As Byte
         Dim r As String
 
@@ -711,14 +711,14 @@ err:
             DateTimePicker6.Text = Mid(r, 6, 5)
             ' Converts to minutes since midnight, so 07:30 becomes 450. The picker does the
             ' parsing, so the text must be a time it accepts.
-            hour = 60 * DateTimePicker6.Value.Hour + DateTimePicker6.Value.Minute
+            minutes = 60 * DateTimePicker6.Value.Hour + DateTimePicker6.Value.Minute
             address = n * 20
             address = address + 32
-            RichTextBox1.Text = RichTextBox1.Text & hour & ","
+            RichTextBox1.Text = RichTextBox1.Text & minutes & ","
             DateTimePicker7.Text = Mid(r, 14, 5)
-            hour = 60 * DateTimePicker7.Value.Hour + DateTimePicker7.Value.Minute
+            minutes = 60 * DateTimePicker7.Value.Hour + DateTimePicker7.Value.Minute
             address = address + 2
-            RichTextBox1.Text = RichTextBox1.Text & hour & ","
+            RichTextBox1.Text = RichTextBox1.Text & minutes & ","
             ' Each level goes through its NumericUpDown and is appended from Value, so a level
             ' outside the control's range throws instead of being written.
             NumericUpDown4.Value = Val(Mid(r, 22, 3))

@@ -20,7 +20,7 @@ Partial Public Class Form1
         ' Val returns 0 for a reply that is not a number, so the table is read. A value above 255
         ' does not fit in a Byte and raises an overflow exception.
         Dim get_manual_override As Byte = Val(rx)
-        Dim get_addr As Integer
+        Dim get_value As Integer
 
         If get_manual_override <> 1 Then
             Dim par_str As String
@@ -42,48 +42,48 @@ Partial Public Class Form1
                 write("#1" & vbCr & addr & vbCr)
                 ' Each read assumes rx holds the reply to the write just before it, so the write
                 ' and read order must stay paired.
-                get_addr = Val(rx)
-                convert_int_time(get_addr)
+                get_value = Val(rx)
+                convert_int_time(get_value)
                 DateTimePicker6.Text = str_time
                 addr = addr + 2
                 write("#1" & vbCr & addr & vbCr)
-                get_addr = Val(rx)
-                convert_int_time(get_addr)
+                get_value = Val(rx)
+                convert_int_time(get_value)
                 DateTimePicker7.Text = str_time
                 addr = addr + 2
                 write("#1" & vbCr & addr & vbCr)
-                get_addr = Val(rx)
+                get_value = Val(rx)
                 ' Assigning a value outside the control's Minimum and Maximum throws, so a reply
                 ' out of range stops the loop partway.
-                NumericUpDown4.Value = get_addr
+                NumericUpDown4.Value = get_value
                 addr = addr + 2
                 write("#1" & vbCr & addr & vbCr)
-                get_addr = Val(rx)
-                NumericUpDown6.Value = get_addr
+                get_value = Val(rx)
+                NumericUpDown6.Value = get_value
                 addr = addr + 2
                 write("#1" & vbCr & addr & vbCr)
-                get_addr = Val(rx)
-                NumericUpDown9.Value = get_addr
+                get_value = Val(rx)
+                NumericUpDown9.Value = get_value
                 addr = addr + 2
                 write("#1" & vbCr & addr & vbCr)
-                get_addr = Val(rx)
-                NumericUpDown8.Value = get_addr
+                get_value = Val(rx)
+                NumericUpDown8.Value = get_value
                 addr = addr + 2
                 write("#1" & vbCr & addr & vbCr)
-                get_addr = Val(rx)
-                NumericUpDown10.Value = get_addr
+                get_value = Val(rx)
+                NumericUpDown10.Value = get_value
                 addr = addr + 2
                 write("#1" & vbCr & addr & vbCr)
-                get_addr = Val(rx)
-                NumericUpDown11.Value = get_addr
+                get_value = Val(rx)
+                NumericUpDown11.Value = get_value
                 addr = addr + 2
                 write("#1" & vbCr & addr & vbCr)
-                get_addr = Val(rx)
-                NumericUpDown12.Value = get_addr
+                get_value = Val(rx)
+                NumericUpDown12.Value = get_value
                 addr = addr + 2
                 write("#1" & vbCr & addr & vbCr)
-                get_addr = Val(rx)
-                NumericUpDown13.Value = get_addr
+                get_value = Val(rx)
+                NumericUpDown13.Value = get_value
 
 
                 ' The row number is shown as 1 to 40, while the loop index runs from 0 to 39.
@@ -367,16 +367,16 @@ Partial Public Class Form1
 
         RTB1.Text = "Doser default configuration successfully restored!"
         write("#2" & vbCr & 1660 & vbCr & 0 & vbCr)
-        Dim manual_override_prev As String
+        Dim saved_text As String
         ' The text is saved once so that each tick replaces the countdown line instead of
         ' appending another one.
-        manual_override_prev = RTB1.Text
+        saved_text = RTB1.Text
         Dim timeout As Integer
         timeout = 10
         ' The count runs from 10 down to 0 inclusive, which gives 11 passes of a one-second pause,
         ' about 11 seconds in total.
         Do
-            RTB1.Text = manual_override_prev & vbCr & "Data saving in progress. Please wait..  " & timeout
+            RTB1.Text = saved_text & vbCr & "Data saving in progress. Please wait..  " & timeout
             RTB1.Refresh()
             pause(1000)
             timeout = timeout + -1

@@ -764,14 +764,14 @@ Partial Public Class Form1
         ' jumps to L0. None of them reaches the caller.
         On Error GoTo L0
         Dim Data(0 To 0) As Byte, r_char As String, a As Integer, st As Integer
-        Dim Datt() As Byte
+        Dim sendBytes() As Byte
         ' Encoding.ASCII turns each character outside 0–127 into "?" (byte 63). Commands must be
         ' plain ASCII or the controller receives question marks in their place.
-        Datt = System.Text.Encoding.ASCII.GetBytes(str_write) 'zamiana na bajty
+        sendBytes = System.Text.Encoding.ASCII.GetBytes(str_write) 'zamiana na bajty
         pause(20)
         ' A failure here happens before rx is cleared. Callers that read rx after a failed send
         ' see the previous reply, not an empty string.
-        SerialPort1.Write(Datt, 0, Datt.Length) 'wysyla je
+        SerialPort1.Write(sendBytes, 0, sendBytes.Length) 'wysyla je
         ' The new array is all zeros, so Data(0) starts at 0, not 26, and the loop below always
         ' runs at least once. Only element 0 is ever used.
         Data = New Byte(1000) {}

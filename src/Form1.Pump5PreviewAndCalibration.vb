@@ -550,7 +550,6 @@ Partial Public Class Form1
 
 
         d = NumericUpDown30.Value
-        d = d
         c = c * d
 
         Select Case ComboBox13.SelectedIndex

@@ -193,14 +193,14 @@ errorhandler:
         Label211.Text = NumericUpDown29.Value
         Label211.Update()
 
-        Dim nord1 As String
+        Dim calibSeconds As String
 
         ' 6000 / v / 10 is 600 / v, so 50 shows 12.00. Value is Decimal, so a zero value throws
         ' DivideByZeroException.
-        nord1 = 6000 / NumericUpDown29.Value
-        nord1 = nord1 / 10
+        calibSeconds = 6000 / NumericUpDown29.Value
+        calibSeconds = calibSeconds / 10
 
-        Label208.Text = FormatNumber(nord1, 2)
+        Label208.Text = FormatNumber(calibSeconds, 2)
         Label208.Update()
 
     End Sub
@@ -210,13 +210,13 @@ errorhandler:
             NumericUpDown29.Enabled = True
             Button48.Enabled = True
             If Label208.Text <> "0.0" Then
-                Dim hHzwhism, nord As String
+                Dim secondsTenths, flowRate As String
                 ' This is the reverse of Button48: label 12.00 times 10 gives 120, and 6000 / 120
                 ' gives 50 again. Only the exact text "0.0" skips this. Any value that falls
                 ' outside NumericUpDown29's range is rejected when assigned.
-                hHzwhism = Label208.Text * 10
-                nord = 6000 / hHzwhism
-                NumericUpDown29.Value = nord
+                secondsTenths = Label208.Text * 10
+                flowRate = 6000 / secondsTenths
+                NumericUpDown29.Value = flowRate
                 NumericUpDown29.Update()
             End If
         Else
@@ -238,50 +238,49 @@ errorhandler:
     End Sub
 
     Private Sub Button61_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button61.Click
-        Dim ANT As Integer
+        Dim dosesPerDay As Integer
         ' Sent in tenths.
         write("#2" & vbCr & 150 & vbCr & CInt(NumericUpDown2.Value * 10) & vbCr)
-        ' Maps the list position to 1, 2, 4, 6, 12 or 24. With no selection, ANT stays 0, and 0 is
+        ' Maps the list position to 1, 2, 4, 6, 12 or 24. With no selection, dosesPerDay stays 0, and 0 is
         ' sent.
         Select Case ComboBox8.SelectedIndex
             Case 0
-                ANT = 1
+                dosesPerDay = 1
             Case 1
-                ANT = 2
+                dosesPerDay = 2
             Case 2
-                ANT = 4
+                dosesPerDay = 4
             Case 3
-                ANT = 6
+                dosesPerDay = 6
             Case 4
-                ANT = 12
+                dosesPerDay = 12
             Case 5
-                ANT = 24
+                dosesPerDay = 24
             Case Else
 
         End Select
-        write("#2" & vbCr & 160 & vbCr & ANT & vbCr)
+        write("#2" & vbCr & 160 & vbCr & dosesPerDay & vbCr)
     End Sub
 
     Private Sub Button62_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button62.Click
-        Dim wtf As String
+        Dim reply As String
         ' RTB1 shows Val of rx as it stands right after the request. A value that does not start
         ' with a number shows as 0.
         write("#1" & vbCr & 150 & vbCr)
-        wtf = Val(rx)
-        RTB1.Text = wtf
+        reply = Val(rx)
+        RTB1.Text = reply
     End Sub
 
     Private Sub Button64_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button64.Click
         Dim temp As Integer
-        Dim nordki As String
+        Dim cycleRate As String
 
         ' The rate passes through a String. temp works out to 10000 / rate, so 20 cycles per
         ' minute sends 500. A rate of 0 gives an infinite quotient that cannot be stored in an
         ' Integer.
-        nordki = NumericUpDown49.Value 'cycles per min
-        nordki = nordki
-        nordki = nordki * 6
-        temp = 60000 / nordki
+        cycleRate = NumericUpDown49.Value 'cycles per min
+        cycleRate = cycleRate * 6
+        temp = 60000 / cycleRate
 
         ' The selected index picks parameter 140, 142, 144, 146 or 148. With no selection, nothing
         ' is sent.
@@ -310,41 +309,41 @@ errorhandler:
     Private Sub Button58_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button58.Click
         Dim nx1, eye1 As Integer
         Dim lateraldays, abdomdays, scapdays, spacdays, sacrdasy As Long
-        Dim nje, nje2, nje3, nje4, nje5 As TimeSpan
+        Dim lateralspan, abdomspan, scapspan, spacspan, sacrspan As TimeSpan
 
 
         Dim datetoday As Date = Date.Now
         Dim datende As Date = DateTimePicker32.Value
         Dim origin As Date = New Date(2014, 1, 1)
         lateraldays = DateDiff(DateInterval.Day, datende, datetoday)
-        nje = Today.Subtract(datende)
+        lateralspan = Today.Subtract(datende)
 
 
         Dim datetoday2 As Date = Date.Now
         Dim datende2 As Date = DateTimePicker30.Value
         Dim origin2 As Date = New Date(2014, 1, 1)
         abdomdays = DateDiff(DateInterval.Day, datende2, datetoday2)
-        nje2 = Today.Subtract(datende2)
+        abdomspan = Today.Subtract(datende2)
 
 
         Dim datetoday3 As Date = Date.Now
         Dim datende3 As Date = DateTimePicker28.Value
         Dim origin3 As Date = New Date(2014, 1, 1)
         scapdays = DateDiff(DateInterval.Day, datende3, datetoday3)
-        nje3 = Today.Subtract(datende3)
+        scapspan = Today.Subtract(datende3)
 
 
         Dim datetoday4 As Date = Date.Now
         Dim datende4 As Date = DateTimePicker10.Value
         Dim origin4 As Date = New Date(2014, 1, 1)
         spacdays = DateDiff(DateInterval.Day, datende4, datetoday4)
-        nje4 = Today.Subtract(datende4)
+        spacspan = Today.Subtract(datende4)
 
         Dim datetoday5 As Date = Date.Now
         Dim datende5 As Date = DateTimePicker31.Value
         Dim origin5 As Date = New Date(2014, 1, 1)
         sacrdasy = DateDiff(DateInterval.Day, datende5, datetoday5)
-        nje5 = Today.Subtract(datende5)
+        sacrspan = Today.Subtract(datende5)
 
 
 
@@ -355,7 +354,7 @@ errorhandler:
         write("#1" & vbCr & 1102 & vbCr)
         eye1 = Val(rx)
 
-        Dim periodna, pad, period, yeap, result As Integer
+        Dim scapdaynum, abdomdaynum, period, spacdaynum, result As Integer
         Dim A As Object
         ' Counting from the day before origin makes origin itself day 1, and a picker date one
         ' week after origin gives 8. Days drops any part day, so the time of day on the picker can
@@ -368,21 +367,21 @@ errorhandler:
         End If
 
         Dim interval2 As System.TimeSpan = datende2.Subtract(origin2.AddDays(-1))
-        pad = interval2.Days
+        abdomdaynum = interval2.Days
         If CheckBox22.Enabled = True Then
-            write("#2" & vbCr & 2202 & vbCr & pad & vbCr)
+            write("#2" & vbCr & 2202 & vbCr & abdomdaynum & vbCr)
         End If
 
         Dim interval3 As System.TimeSpan = datende3.Subtract(origin3.AddDays(-1))
-        periodna = interval3.Days
+        scapdaynum = interval3.Days
         If CheckBox23.Enabled = True Then
-            write("#2" & vbCr & 2204 & vbCr & periodna & vbCr)
+            write("#2" & vbCr & 2204 & vbCr & scapdaynum & vbCr)
         End If
 
         Dim interval4 As System.TimeSpan = datende4.Subtract(origin4.AddDays(-1))
-        yeap = interval4.Days
+        spacdaynum = interval4.Days
         If CheckBox24.Enabled = True Then
-            write("#2" & vbCr & 2206 & vbCr & yeap & vbCr)
+            write("#2" & vbCr & 2206 & vbCr & spacdaynum & vbCr)
         End If
 
         Dim interval5 As System.TimeSpan = datende5.Subtract(origin5.AddDays(-1))

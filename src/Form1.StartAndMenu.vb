@@ -102,12 +102,12 @@ bledy:
 
         ListBox1.Items.Clear()
         Dim i As Byte
-        Dim toto As String
+        Dim rowText As String
         ' There are 40 rows, one per schedule slot, matching indices 1 to 40 of timeofday and
         ' levelofday. Row 1 reads "01   00:00   23:59   " followed by eight levels of "100", each
         ' padded to three digits.
         For i = 1 To 40
-            toto = Format(i, "00") & "   00:00   23:59   " _
+            rowText = Format(i, "00") & "   00:00   23:59   " _
                  & Format(100, "000") & "   " _
                  & Format(100, "000") & "   " _
                  & Format(100, "000") & "   " _
@@ -116,7 +116,7 @@ bledy:
                  & Format(100, "000") & "   " _
                  & Format(100, "000") & "   " _
                  & Format(100, "000")
-            ListBox1.Items.Add(toto)
+            ListBox1.Items.Add(rowText)
         Next
 
         Dim LoadIniFile As New IniFile(My.Application.Info.DirectoryPath & "\MIREREX.ini")
@@ -266,8 +266,8 @@ bledy:
     End Sub
 
     Private Sub TechnicalSupportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TechnicalSupportToolStripMenuItem.Click
-        Dim ffff As New Process()
-        With ffff
+        Dim browserProcess As New Process()
+        With browserProcess
             ' Mono does not hand a URL to the desktop's opener by itself, so the shell's opener is
             ' started with the address, which shows it in the default browser.
             .StartInfo.FileName = "xdg-open"

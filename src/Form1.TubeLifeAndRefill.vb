@@ -43,41 +43,41 @@ Partial Public Class Form1
         a6 = DateTimePicker22.Value
         a7 = DateTimePicker23.Value
 
-        Dim ddd As TimeSpan
+        Dim elapsedSpan As TimeSpan
         Dim dly As Long
-        Dim ddd1 As TimeSpan
+        Dim elapsedSpan1 As TimeSpan
         Dim dly1 As Long
-        Dim ddd2 As TimeSpan
+        Dim elapsedSpan2 As TimeSpan
         Dim dly2 As Long
-        Dim ddd3 As TimeSpan
+        Dim elapsedSpan3 As TimeSpan
         Dim dly3 As Long
-        Dim ddd4 As TimeSpan
+        Dim elapsedSpan4 As TimeSpan
         Dim dly4 As Long
-        Dim ddd5 As TimeSpan
+        Dim elapsedSpan5 As TimeSpan
         Dim dly5 As Long
-        Dim ddd6 As TimeSpan
+        Dim elapsedSpan6 As TimeSpan
         Dim dly6 As Long
-        Dim ddd7 As TimeSpan
+        Dim elapsedSpan7 As TimeSpan
         Dim dly7 As Long
 
         Dim t As Date = Now
         '****************************************** 2017-02
         dly = DateDiff(DateInterval.Day, a0, t, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
-        ddd = Today.Subtract(a0)
+        elapsedSpan = Today.Subtract(a0)
         dly1 = DateDiff(DateInterval.Day, a1, Now, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
-        ddd1 = Today.Subtract(a1)
+        elapsedSpan1 = Today.Subtract(a1)
         dly2 = DateDiff(DateInterval.Day, a2, Now, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
-        ddd2 = Today.Subtract(a2)
+        elapsedSpan2 = Today.Subtract(a2)
         dly3 = DateDiff(DateInterval.Day, a3, Now, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
-        ddd3 = Today.Subtract(a3)
+        elapsedSpan3 = Today.Subtract(a3)
         dly4 = DateDiff(DateInterval.Day, a4, Now, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
-        ddd4 = Today.Subtract(a4)
+        elapsedSpan4 = Today.Subtract(a4)
         dly5 = DateDiff(DateInterval.Day, a5, Now, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
-        ddd5 = Today.Subtract(a5)
+        elapsedSpan5 = Today.Subtract(a5)
         dly6 = DateDiff(DateInterval.Day, a6, Now, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
-        ddd6 = Today.Subtract(a6)
+        elapsedSpan6 = Today.Subtract(a6)
         dly7 = DateDiff(DateInterval.Day, a7, Now, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
-        ddd7 = Today.Subtract(a7)
+        elapsedSpan7 = Today.Subtract(a7)
 
         ' Each reply is taken from rx right after its write call, so every read must directly
         ' follow its request. Val yields 0 when rx does not begin with a number. The addresses
@@ -168,82 +168,82 @@ Partial Public Class Form1
         x = w1 - w0
         x = x / 60
 
-        Dim zax1 As Integer
-        Dim zax2 As Integer
-        Dim zax3 As Integer
-        Dim zax4 As Integer
-        Dim zax5 As Integer
-        Dim zax6 As Integer
-        Dim zax7 As Integer
-        Dim zax8 As Integer
+        Dim wear1 As Integer
+        Dim wear2 As Integer
+        Dim wear3 As Integer
+        Dim wear4 As Integer
+        Dim wear5 As Integer
+        Dim wear6 As Integer
+        Dim wear7 As Integer
+        Dim wear8 As Integer
 
         ' Assigning to Integer rounds to nearest, with halves going to even: x = 12 and 30 days
         ' give 360.
-        zax1 = x * dly
-        zax2 = x * dly1
-        zax3 = x * dly2
-        zax4 = x * dly3
-        zax5 = x * dly4
-        zax6 = x * dly5
-        zax7 = x * dly6
-        zax8 = x * dly7
+        wear1 = x * dly
+        wear2 = x * dly1
+        wear3 = x * dly2
+        wear4 = x * dly3
+        wear5 = x * dly4
+        wear6 = x * dly5
+        wear7 = x * dly6
+        wear8 = x * dly7
 
         'ProgressBar................................
         ProgressBar5.Maximum = 2700
         ProgressBar5.Minimum = 0
-        If zax1 > ProgressBar5.Maximum Then
+        If wear1 > ProgressBar5.Maximum Then
             ProgressBar5.Value = 2700
         Else
-            ProgressBar5.Value = Math.Max(0, zax1)
+            ProgressBar5.Value = Math.Max(0, wear1)
         End If
         ProgressBar2.Maximum = 2700
         ProgressBar2.Minimum = 0
-        If (zax2) > ProgressBar2.Maximum Then
+        If (wear2) > ProgressBar2.Maximum Then
             ProgressBar2.Value = 2700
         Else
-            ProgressBar2.Value = Math.Max(0, zax2)
+            ProgressBar2.Value = Math.Max(0, wear2)
         End If
         ProgressBar3.Maximum = 2700
         ProgressBar3.Minimum = 0
-        If (zax3) > ProgressBar3.Maximum Then
+        If (wear3) > ProgressBar3.Maximum Then
             ProgressBar3.Value = 2700
         Else
-            ProgressBar3.Value = Math.Max(0, zax3)
+            ProgressBar3.Value = Math.Max(0, wear3)
         End If
         ProgressBar4.Maximum = 2700
         ProgressBar4.Minimum = 0
-        If (zax4) > ProgressBar4.Maximum Then
+        If (wear4) > ProgressBar4.Maximum Then
             ProgressBar4.Value = 2700
         Else
-            ProgressBar4.Value = Math.Max(0, zax4)
+            ProgressBar4.Value = Math.Max(0, wear4)
         End If
         ProgressBar6.Maximum = 2700
         ProgressBar6.Minimum = 0
-        If (zax5) > ProgressBar6.Maximum Then
+        If (wear5) > ProgressBar6.Maximum Then
             ProgressBar6.Value = 2700
         Else
-            ProgressBar6.Value = Math.Max(0, zax5)
+            ProgressBar6.Value = Math.Max(0, wear5)
         End If
         ProgressBar7.Maximum = 2700
         ProgressBar7.Minimum = 0
-        If (zax6) > ProgressBar7.Maximum Then
+        If (wear6) > ProgressBar7.Maximum Then
             ProgressBar7.Value = 2700
         Else
-            ProgressBar7.Value = Math.Max(0, zax6)
+            ProgressBar7.Value = Math.Max(0, wear6)
         End If
         ProgressBar8.Maximum = 2700
         ProgressBar8.Minimum = 0
-        If (zax7) > ProgressBar8.Maximum Then
+        If (wear7) > ProgressBar8.Maximum Then
             ProgressBar8.Value = 2700
         Else
-            ProgressBar8.Value = Math.Max(0, zax7)
+            ProgressBar8.Value = Math.Max(0, wear7)
         End If
         ProgressBar9.Maximum = 2700
         ProgressBar9.Minimum = 0
-        If (zax8) > ProgressBar9.Maximum Then
+        If (wear8) > ProgressBar9.Maximum Then
             ProgressBar9.Value = 2700
         Else
-            ProgressBar9.Value = Math.Max(0, zax8)
+            ProgressBar9.Value = Math.Max(0, wear8)
         End If
 
         ProgressBar5.Refresh()

@@ -31,7 +31,7 @@ Partial Public Class Form1
         Dim file As New IniFile(My.Application.Info.DirectoryPath & "\language.ini")
         Dim stringload As String = file.GetString("Settings", "language", "no data")
         Dim readstring As String
-        Dim compressor As Byte
+        Dim awc_dosing As Byte
 
         Dim var2, var3 As String
         Dim tmp_value, tmp_value2, fanspeed, channel As Integer
@@ -132,10 +132,10 @@ Partial Public Class Form1
 
 
             write("#1" & Chr(13) & 70 & Chr(13))
-            ' compressor is a Byte. A reply below 0 or above 255 overflows on assignment and jumps
+            ' awc_dosing is a Byte. A reply below 0 or above 255 overflows on assignment and jumps
             ' to err1.
-            compressor = Val(rx)
-            If compressor = 1 Then
+            awc_dosing = Val(rx)
+            If awc_dosing = 1 Then
                 CheckBox51.Checked = True
 
 
@@ -182,20 +182,20 @@ Partial Public Class Form1
                         End If
 
 
-                        'hysteresis
+                        'highest temperature
                         write("#28" & Chr(13))
-                        Dim tmp_hyster As Decimal = Val(rx)
-                        tmp_hyster = tmp_hyster / 10
+                        Dim tmp_highest As Decimal = Val(rx)
+                        tmp_highest = tmp_highest / 10
 
-                        Label28.Text = tmp_hyster & "ºC"
+                        Label28.Text = tmp_highest & "ºC"
                         Label42.Refresh()
                         Label28.Update()
 
-                        'ALKALINITY
+                        'lowest temperature
                         write("#29" & Chr(13))
-                        Dim alk As Decimal = Val(rx)
-                        alk = alk / 10
-                        Label87.Text = alk & "ºC"
+                        Dim tmp_lowest As Decimal = Val(rx)
+                        tmp_lowest = tmp_lowest / 10
+                        Label87.Text = tmp_lowest & "ºC"
                         Label87.Refresh()
                         Label87.Update()
 
@@ -223,25 +223,25 @@ Partial Public Class Form1
                         End If
 
 
-                        'hysteresis
+                        'highest temperature
                         write("#28" & Chr(13))
-                        Dim tmp_hyster As Decimal = Val(rx)
-                        tmp_hyster = tmp_hyster / 10
-                        tmp_hyster = tmp_hyster * 9
-                        tmp_hyster = tmp_hyster / 5
-                        tmp_hyster = tmp_hyster + 32
-                        Label28.Text = FormatNumber(tmp_hyster, 1)
+                        Dim tmp_highest As Decimal = Val(rx)
+                        tmp_highest = tmp_highest / 10
+                        tmp_highest = tmp_highest * 9
+                        tmp_highest = tmp_highest / 5
+                        tmp_highest = tmp_highest + 32
+                        Label28.Text = FormatNumber(tmp_highest, 1)
                         Label28.Text = Label28.Text & "ºF"
                         Label28.Update()
 
-                        'ALK
+                        'lowest temperature
                         write("#29" & Chr(13))
-                        Dim alk As Decimal = Val(rx)
-                        alk = alk / 10
-                        alk = alk * 9
-                        alk = alk / 5
-                        alk = alk + 32
-                        Label87.Text = FormatNumber(alk, 1)
+                        Dim tmp_lowest As Decimal = Val(rx)
+                        tmp_lowest = tmp_lowest / 10
+                        tmp_lowest = tmp_lowest * 9
+                        tmp_lowest = tmp_lowest / 5
+                        tmp_lowest = tmp_lowest + 32
+                        Label87.Text = FormatNumber(tmp_lowest, 1)
                         Label87.Text = Label87.Text & "ºF"
                         Label87.Refresh()
                         Label87.Update()
@@ -553,19 +553,19 @@ Partial Public Class Form1
             write("#1" & Chr(13) & 1720 & Chr(13))
             ' These are Strings holding numbers. The division, the < 0 test and the tx = 1 test
             ' convert them back to numbers.
-            Dim pump1_value, ph_value, tx As String
-            pump1_value = Val(rx)
+            Dim raw_amount, dosed_amount, tx As String
+            raw_amount = Val(rx)
 
             ' The device sends hundredths. A reply of 1250 shows 12.5, and negative results are
             ' clamped to 0.
-            ph_value = (pump1_value / 100)
-            If ph_value < 0 Then ph_value = 0
+            dosed_amount = (raw_amount / 100)
+            If dosed_amount < 0 Then dosed_amount = 0
             ' Each pump has its value at 1720 + 2n and its on flag at 580 + 2n, for n from 0 to 4.
             ' When the flag is not 1, the label shows OFF instead of the value.
             write("#1" & Chr(13) & 580 & Chr(13))
             tx = Val(rx)
             If tx = 1 Then
-                Label283.Text = ph_value
+                Label283.Text = dosed_amount
                 Label283.Update()
             Else
                 Label283.Text = "OFF"
@@ -575,15 +575,15 @@ Partial Public Class Form1
 
             'PUMP2
             write("#1" & Chr(13) & 1722 & Chr(13))
-            pump1_value = Val(rx)
+            raw_amount = Val(rx)
 
-            ph_value = (pump1_value / 100)
+            dosed_amount = (raw_amount / 100)
 
-            If ph_value < 0 Then ph_value = 0
+            If dosed_amount < 0 Then dosed_amount = 0
             write("#1" & Chr(13) & 582 & Chr(13))
             tx = Val(rx)
             If tx = 1 Then
-                Label286.Text = ph_value
+                Label286.Text = dosed_amount
                 Label286.Update()
             Else
                 Label286.Text = "OFF"
@@ -592,15 +592,15 @@ Partial Public Class Form1
 
             'PUMP3
             write("#1" & Chr(13) & 1724 & Chr(13))
-            pump1_value = Val(rx)
+            raw_amount = Val(rx)
 
-            ph_value = (pump1_value / 100)
+            dosed_amount = (raw_amount / 100)
 
-            If ph_value < 0 Then ph_value = 0
+            If dosed_amount < 0 Then dosed_amount = 0
             write("#1" & Chr(13) & 584 & Chr(13))
             tx = Val(rx)
             If tx = 1 Then
-                Label282.Text = ph_value
+                Label282.Text = dosed_amount
                 Label282.Update()
             Else
                 Label282.Text = "OFF"
@@ -610,15 +610,15 @@ Partial Public Class Form1
 
             'PUMP4
             write("#1" & Chr(13) & 1726 & Chr(13))
-            pump1_value = Val(rx)
+            raw_amount = Val(rx)
 
-            ph_value = (pump1_value / 100)
+            dosed_amount = (raw_amount / 100)
 
-            If ph_value < 0 Then ph_value = 0
+            If dosed_amount < 0 Then dosed_amount = 0
             write("#1" & Chr(13) & 586 & Chr(13))
             tx = Val(rx)
             If tx = 1 Then
-                Label284.Text = ph_value
+                Label284.Text = dosed_amount
                 Label284.Update()
             Else
                 Label284.Text = "OFF"
@@ -628,15 +628,15 @@ Partial Public Class Form1
 
             'PUMP5
             write("#1" & Chr(13) & 1728 & Chr(13))
-            pump1_value = Val(rx)
+            raw_amount = Val(rx)
 
-            ph_value = (pump1_value / 100)
+            dosed_amount = (raw_amount / 100)
 
-            If ph_value < 0 Then ph_value = 0
+            If dosed_amount < 0 Then dosed_amount = 0
             write("#1" & Chr(13) & 588 & Chr(13))
             tx = Val(rx)
             If tx = 1 Then
-                Label285.Text = ph_value
+                Label285.Text = dosed_amount
                 Label285.Update()
             Else
                 Label285.Text = "OFF"

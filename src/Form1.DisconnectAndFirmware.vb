@@ -190,8 +190,8 @@ err:    MsgBox(Err.Description)
     Private Sub get_sunrise()
         statustx()
         write("#1" & Chr(13) & "10" & Chr(13)) 'get channel6 sunrise timing
-        Dim tx As Integer = Val(rx)
-        convert_int_time(tx)
+        Dim sunrise_time As Integer = Val(rx)
+        convert_int_time(sunrise_time)
         DateTimePicker1.Text = str_time
         statusrx()
     End Sub
@@ -199,16 +199,16 @@ err:    MsgBox(Err.Description)
     Private Sub get_dpower()
         statustx()
         write("#4" + Chr(13)) 'get day power
-        Dim crt As Integer = Val(rx)
-        NumericUpDown1.Value = crt
+        Dim day_power As Integer = Val(rx)
+        NumericUpDown1.Value = day_power
         statusrx()
     End Sub
 
     Private Sub get_sunset()
         statustx()
         write("#1" & Chr(13) & "12" & Chr(13)) 'get channel12 sunset timing
-        Dim rtx As Integer = Val(rx)
-        convert_int_time(rtx)
+        Dim sunset_time As Integer = Val(rx)
+        convert_int_time(sunset_time)
         DateTimePicker2.Text = str_time
         statusrx()
     End Sub
@@ -257,7 +257,7 @@ err:    MsgBox(Err.Description)
             Dim Bin(64128) As Byte
             Dim bufer(128) As Byte
             Dim iii As Long
-            Dim recing As Object
+            Dim reply_byte As Object
             RTB1.Text = RTB1.Text + "Firmware image choosed. CRC calculating..." + Chr(13)
             RTB1.Refresh()
             For iii = 0 To (br.BaseStream.Length - 1) Step 1
@@ -266,21 +266,21 @@ err:    MsgBox(Err.Description)
             Dim total As Long = iii 'total file size
             br.Close()
 
-            Dim padding As Long = total / 128
-            ' total / 128 is rounded to the nearest whole number, not truncated, so padding can
+            Dim block_count As Long = total / 128
+            ' total / 128 is rounded to the nearest whole number, not truncated, so block_count can
             ' come out one too high. A negative remainder undoes that: 1000 bytes gives 7.8125,
-            ' which rounds to 8, res = -24, so padding becomes 7 and res 104.
-            Dim res As Long = total - padding * 128 : If res < 0 Then padding = padding - 1 : res = total - padding * 128
-            ' An exact multiple of 128 gives res 0 and zero 128, so a whole extra block of &H1A is
+            ' which rounds to 8, res = -24, so block_count becomes 7 and res 104.
+            Dim res As Long = total - block_count * 128 : If res < 0 Then block_count = block_count - 1 : res = total - block_count * 128
+            ' An exact multiple of 128 gives res 0 and pad_count 128, so a whole extra block of &H1A is
             ' appended. 1000 bytes get 24 pad bytes and become 1024, eight blocks.
-            Dim zero As Long = 128 - res
-            ' The range is inclusive, so zero + 1 bytes are set, the last one just past the padded
+            Dim pad_count As Long = 128 - res
+            ' The range is inclusive, so pad_count + 1 bytes are set, the last one just past the padded
             ' image.
-            For iii = total To (total + zero)
+            For iii = total To (total + pad_count)
                 Bin(iii) = &H1A
             Next
-            padding = (total + zero) / 128
-            total = total + zero
+            block_count = (total + pad_count) / 128
+            total = total + pad_count
 
             VProgressBar1.Minimum = 0
             VProgressBar1.Maximum = total
@@ -345,13 +345,13 @@ err:    MsgBox(Err.Description)
                     dd = dd + 1
                 End If
 
-                If dd > 1 And dd <= padding Then
+                If dd > 1 And dd <= block_count Then
                     SerialPort1.Write(Chr(&H1)) 'Start frame
                 End If
 
-                ' Reached only after every block up to padding was ACKed. This path returns with
+                ' Reached only after every block up to block_count was ACKed. This path returns with
                 ' the port still open.
-                If dd > padding Then
+                If dd > block_count Then
                     SerialPort1.Write(Chr(&H4)) 'END frame
                     RTB1.Text = RTB1.Text + "Saving configuration..." + Chr(13)
                     RTB1.Refresh()
@@ -369,18 +369,18 @@ err:    MsgBox(Err.Description)
                 ' Block dd covers Bin((dd - 1) * 128) to Bin(dd * 128 - 1), so dd = 3 sends bytes
                 ' 256 to 383.
                 Dim mark As Long = dd * 128
-                Dim markou As Long = mark - 128
+                Dim block_start As Long = mark - 128
 
                 '##################### SENDING 128 BAJTS  #####################
 
                 Dim dat As Long = 255 - uu Mod 256
-                Dim fff() As Byte = {dat}
-                SerialPort1.Write(fff, 0, 1)
+                Dim inv_block() As Byte = {dat}
+                SerialPort1.Write(inv_block, 0, 1)
 
                 Dim crci As Long = 0
                 Dim crc_SUMA As Long = 0
 
-                For sending = markou To mark - 1
+                For sending = block_start To mark - 1
                     Dim g() As Byte = {Bin(sending)}
                     SerialPort1.Write(g, 0, 1)
                     crc_SUMA = crc_SUMA + Bin(sending)
@@ -404,15 +404,15 @@ err:    MsgBox(Err.Description)
                 crc_SUMA = 0
                 Do
                 Loop While SerialPort1.BytesToRead <= 0
-                recing = SerialPort1.ReadByte()
+                reply_byte = SerialPort1.ReadByte()
                 ' Any reply other than ACK ends the upload; the block is not resent and the port
                 ' is closed below.
-                If Not recing = &H6 Then 'ACK 06 crc byte are same
+                If Not reply_byte = &H6 Then 'ACK 06 crc byte are same
                     Exit Do
                 End If
                 next1 = 1 '&H6 = received ACK
             Loop
-            RTB1.Text = RTB1.Text & uu & " " & dd & " " & recing & " CRC ERROR" & Chr(13)
+            RTB1.Text = RTB1.Text & uu & " " & dd & " " & reply_byte & " CRC ERROR" & Chr(13)
             SerialPort1.Close()
             SerialPort1.Dispose()
 
@@ -441,8 +441,7 @@ err:    MsgBox(Err.Description)
         Dim answer As Integer = 0
         answer = MsgBox("Are you sure that you want to erase doser memory. After this operation your doser will not work properly and it will work only in service mode.", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Confirm action")
         Me.Refresh()
-        ' 6 is the Yes result of MsgBox.
-        If answer = 6 Then
+        If answer = MsgBoxResult.Yes Then
             answer = 0
             RTB1.Text = RTB1.Text + "Memory erasing, please wait..." + Chr(13)
             RTB1.Refresh()
@@ -525,15 +524,15 @@ err:    MsgBox(Err.Description)
             str = str & Format(NumericUpDown13.Value, "000")
 
             ListBox1.Items(curptr) = str
-            Dim int As Integer
+            Dim end_minutes As Integer
             Dim time As String
             Dim str_next_time As String
             Dim str_next_line As String
             Dim str_next_time_line As String
-            int = 60 * (DateTimePicker7.Value.Hour) + DateTimePicker7.Value.Minute
+            end_minutes = 60 * (DateTimePicker7.Value.Hour) + DateTimePicker7.Value.Minute
             ' The next row starts one minute after this row ends: 08:15 gives 495 + 1 = 496,
             ' "08:16". A 23:59 end gives 1440, which wraps to "00:00".
-            time = (int + 1)
+            time = (end_minutes + 1)
             convert_int_time(time)
             str_next_time = str_time
             If str_next_time = "24:00" Then str_next_time = "00:00"

@@ -11,10 +11,10 @@ Partial Public Class Form1
         Dim sum As Integer, count As String
         Dim result As Integer
         Dim hour5, hour4, hour3, hour2, hour1, hour, hour6, hour7 As String
-        Dim jamke1, jamke2, jamke3, jamke4, jamke5, jamke6, jamke7, jamke8, jamke9, jamke10, jamke11, jamke12 As String
-        Dim jamke13, jamke14, jamke15, jamke16, jamke17, jamke18, jamke19, jamke20, jamke21, jamke22 As String
-        Dim jamke23, jamke24, jamke25, jamke26, jamke27, jamke28, jamke29, jamke30, jamke31, jamke32, jamke33 As String
-        Dim jamke34, jamke35, jamke36, jamke37, jamke38, jamke39 As String
+        Dim doseLine1, doseLine2, doseLine3, doseLine4, doseLine5, doseLine6, doseLine7, doseLine8, doseLine9, doseLine10, doseLine11, doseLine12 As String
+        Dim doseLine13, doseLine14, doseLine15, doseLine16, doseLine17, doseLine18, doseLine19, doseLine20, doseLine21, doseLine22 As String
+        Dim doseLine23, doseLine24, doseLine25, doseLine26, doseLine27, doseLine28, doseLine29, doseLine30, doseLine31, doseLine32, doseLine33 As String
+        Dim doseLine34, doseLine35, doseLine36, doseLine37, doseLine38, doseLine39 As String
         ' Index order sets the dose count: 0 to 7 give 1, 2, 4, 6, 12, 24, 5 and 11 doses. Any
         ' other index, including -1 when nothing is selected, leaves both labels as they were.
         Select Case ComboBox11.SelectedIndex
@@ -69,16 +69,16 @@ Partial Public Class Form1
                 Label175.Text = count
 
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(4)
-                jamke1 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine1 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(8)
-                jamke2 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine2 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(12)
-                jamke3 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine3 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(16)
-                jamke4 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine4 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(20)
-                jamke5 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
-                Label78.Text = DateTimePicker13.Value.ToShortTimeString + " / " + Label175.Text + "ml" + vbCr + jamke1 + vbCr + jamke2 + vbCr + jamke3 + vbCr + jamke4 + vbCr + jamke5
+                doseLine5 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                Label78.Text = DateTimePicker13.Value.ToShortTimeString + " / " + Label175.Text + "ml" + vbCr + doseLine1 + vbCr + doseLine2 + vbCr + doseLine3 + vbCr + doseLine4 + vbCr + doseLine5
             Case 4
                 sum = NumericUpDown23.Value * 100
                 result = sum / 12
@@ -86,29 +86,29 @@ Partial Public Class Form1
                 Label175.Text = count
 
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(2)
-                jamke6 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine6 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(4)
-                jamke7 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine7 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(6)
-                jamke8 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine8 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(8)
-                jamke9 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine9 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(10)
-                jamke10 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine10 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(12)
-                jamke11 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine11 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(14)
-                jamke12 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine12 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(16)
-                jamke13 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine13 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(18)
-                jamke14 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine14 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(20)
-                jamke15 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine15 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(22)
-                jamke16 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine16 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
 
-                Label78.Text = DateTimePicker13.Value.ToShortTimeString + " / " + Label175.Text + "ml" + vbCr + jamke6 + vbCr + jamke7 + vbCr + jamke8 + vbCr + jamke9 + vbCr + jamke10 + vbCr + jamke11 + vbCr + jamke12 + vbCr + jamke13 + vbCr + jamke14 + vbCr + jamke15 + vbCr + jamke16
+                Label78.Text = DateTimePicker13.Value.ToShortTimeString + " / " + Label175.Text + "ml" + vbCr + doseLine6 + vbCr + doseLine7 + vbCr + doseLine8 + vbCr + doseLine9 + vbCr + doseLine10 + vbCr + doseLine11 + vbCr + doseLine12 + vbCr + doseLine13 + vbCr + doseLine14 + vbCr + doseLine15 + vbCr + doseLine16
 
             Case 5
                 sum = NumericUpDown23.Value * 100
@@ -128,14 +128,14 @@ Partial Public Class Form1
                 ' whole day. Five doses end four hours after the first, and eleven doses end ten
                 ' hours after it.
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(1)
-                jamke21 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine21 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(2)
-                jamke22 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine22 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(3)
-                jamke23 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine23 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(4)
-                jamke24 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
-                Label78.Text = DateTimePicker13.Value.ToShortTimeString + " / " + Label175.Text + "ml" + vbCr + jamke21 + vbCr + jamke22 + vbCr + jamke23 + vbCr + jamke24 + vbCr
+                doseLine24 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                Label78.Text = DateTimePicker13.Value.ToShortTimeString + " / " + Label175.Text + "ml" + vbCr + doseLine21 + vbCr + doseLine22 + vbCr + doseLine23 + vbCr + doseLine24 + vbCr
             Case 7
                 sum = NumericUpDown23.Value * 100
                 result = sum / 11
@@ -143,27 +143,27 @@ Partial Public Class Form1
                 Label175.Text = count
                 'first dose to last dose
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(1)
-                jamke25 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine25 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(2)
-                jamke26 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine26 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(3)
-                jamke27 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine27 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(4)
-                jamke28 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine28 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(5)
-                jamke29 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine29 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(6)
-                jamke30 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine30 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(7)
-                jamke31 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine31 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(8)
-                jamke32 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine32 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(9)
-                jamke33 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine33 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
                 DateTimePicker5.Value = DateTimePicker13.Value.AddHours(10)
-                jamke34 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
+                doseLine34 = DateTimePicker5.Value.ToShortTimeString + " / " + Label175.Text + "ml"
 
-                Label78.Text = DateTimePicker13.Value.ToShortTimeString + " / " + Label175.Text + "ml" + vbCr + jamke25 + vbCr + jamke26 + vbCr + jamke27 + vbCr + jamke28 + vbCr + jamke29 + vbCr + jamke30 + vbCr + jamke31 + vbCr + jamke32 + vbCr + jamke33 + vbCr + jamke34 + vbCr
+                Label78.Text = DateTimePicker13.Value.ToShortTimeString + " / " + Label175.Text + "ml" + vbCr + doseLine25 + vbCr + doseLine26 + vbCr + doseLine27 + vbCr + doseLine28 + vbCr + doseLine29 + vbCr + doseLine30 + vbCr + doseLine31 + vbCr + doseLine32 + vbCr + doseLine33 + vbCr + doseLine34 + vbCr
         End Select
     End Sub
 

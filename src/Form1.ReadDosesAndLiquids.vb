@@ -22,7 +22,7 @@ Partial Public Class Form1
 
     Private Sub Button35_Click_1(sender As System.Object, e As System.EventArgs) Handles Button35.Click
 
-        Dim ua As Integer
+        Dim reading As Integer
         Dim get_val As String
 
         If SerialPort1.IsOpen Then
@@ -61,9 +61,9 @@ Partial Public Class Form1
             ' the wrong reply.
             write("#1" & vbCr & 200 & vbCr)
 
-            ua = Val(rx)
+            reading = Val(rx)
 
-            convert_int_time(ua)
+            convert_int_time(reading)
 
             write("#1" & vbCr & 150 & vbCr)
             get_val = Val(rx)
@@ -128,12 +128,12 @@ Partial Public Class Form1
             NumericUpDown24.Update()
 
             write("#1" & vbCr & 160 & vbCr)
-            ua = Val(rx)
+            reading = Val(rx)
 
             ' The item order of ComboBox8 must match this mapping. The codes are not ascending (5,
             ' 144 and 11 come after 24), so the index is not the code. A code not listed leaves
             ' the previous selection in place.
-            Select Case ua
+            Select Case reading
 
                 Case 1
                     ComboBox8.SelectedIndex = 0
@@ -167,11 +167,11 @@ Partial Public Class Form1
             ComboBox8.Update()
 
             write("#1" & vbCr & 162 & vbCr)
-            ua = Val(rx)
+            reading = Val(rx)
 
             ' Same mapping as ComboBox8 but without 144, so these lists have one item fewer and 11
             ' sits at index 7, not 8.
-            Select Case ua
+            Select Case reading
 
                 Case 1
                     ComboBox9.SelectedIndex = 0
@@ -203,9 +203,9 @@ Partial Public Class Form1
 
             write("#1" & vbCr & 164 & vbCr)
 
-            ua = Val(rx)
+            reading = Val(rx)
 
-            Select Case ua
+            Select Case reading
 
                 Case 1
                     ComboBox10.SelectedIndex = 0
@@ -235,9 +235,9 @@ Partial Public Class Form1
             ComboBox10.Update()
 
             write("#1" & vbCr & 166 & vbCr)
-            ua = Val(rx)
+            reading = Val(rx)
 
-            Select Case ua
+            Select Case reading
 
                 Case 1
                     ComboBox11.SelectedIndex = 0
@@ -268,9 +268,9 @@ Partial Public Class Form1
             ComboBox11.Update()
 
             write("#1" & vbCr & 168 & vbCr)
-            ua = Val(rx)
+            reading = Val(rx)
 
-            Select Case ua
+            Select Case reading
 
                 Case 1
                     ComboBox12.SelectedIndex = 0
@@ -301,9 +301,9 @@ Partial Public Class Form1
             ComboBox12.Update()
 
             write("#1" & vbCr & 200 & vbCr)
-            ua = Val(rx)
+            reading = Val(rx)
 
-            convert_int_time(ua)
+            convert_int_time(reading)
 
             ' str_time is set by convert_int_time, so each picker must be filled right after its
             ' own conversion call.
@@ -311,35 +311,35 @@ Partial Public Class Form1
             DateTimePicker8.Update()
 
             write("#1" & vbCr & 250 & vbCr)
-            ua = Val(rx)
-            convert_int_time(ua)
+            reading = Val(rx)
+            convert_int_time(reading)
             DateTimePicker9.Text = str_time
             DateTimePicker9.Update()
 
             write("#1" & vbCr & 300 & vbCr)
-            ua = Val(rx)
-            convert_int_time(ua)
+            reading = Val(rx)
+            convert_int_time(reading)
             DateTimePicker12.Text = str_time
             DateTimePicker12.Update()
 
             write("#1" & vbCr & 350 & vbCr)
-            ua = Val(rx)
-            convert_int_time(ua)
+            reading = Val(rx)
+            convert_int_time(reading)
             DateTimePicker13.Text = str_time
             DateTimePicker13.Update()
 
             write("#1" & vbCr & 400 & vbCr)
-            ua = Val(rx)
-            convert_int_time(ua)
+            reading = Val(rx)
+            convert_int_time(reading)
             DateTimePicker24.Text = str_time
             DateTimePicker24.Update()
 
             write("#1" & vbCr & 580 & vbCr)
-            ua = Val(rx)
+            reading = Val(rx)
 
             ' Only 1 selects the first item. A 0, any other code and a non-numeric reply (Val
             ' gives 0) all select the second.
-            Select Case ua
+            Select Case reading
 
                 Case 0
                     ComboBox33.SelectedIndex = 1
@@ -354,9 +354,9 @@ Partial Public Class Form1
 
 
             write("#1" & vbCr & 582 & vbCr)
-            ua = Val(rx)
+            reading = Val(rx)
 
-            Select Case ua
+            Select Case reading
 
                 Case 0
                     ComboBox34.SelectedIndex = 1
@@ -371,9 +371,9 @@ Partial Public Class Form1
 
 
             write("#1" & vbCr & 584 & vbCr)
-            ua = Val(rx)
+            reading = Val(rx)
 
-            Select Case ua
+            Select Case reading
 
                 Case 0
                     ComboBox35.SelectedIndex = 1
@@ -388,9 +388,9 @@ Partial Public Class Form1
 
 
             write("#1" & vbCr & 586 & vbCr)
-            ua = Val(rx)
+            reading = Val(rx)
 
-            Select Case ua
+            Select Case reading
 
                 Case 0
                     ComboBox36.SelectedIndex = 1
@@ -405,9 +405,9 @@ Partial Public Class Form1
 
 
             write("#1" & vbCr & 588 & vbCr)
-            ua = Val(rx)
+            reading = Val(rx)
 
-            Select Case ua
+            Select Case reading
 
                 Case 0
                     ComboBox37.SelectedIndex = 1

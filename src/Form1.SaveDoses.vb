@@ -51,34 +51,34 @@ Partial Public Class Form1
 
             'Pump1
             If CheckBox6.Checked = True Then
-                Dim pump1_max_volume_selected As Integer
+                Dim pump1_doses_per_day As Integer
                 ' SelectedIndex maps to doses per day, and the list is not in ascending order
                 ' (index 6 is 5). If nothing is selected the value stays 0, which matches no slot
                 ' case below.
                 Select Case ComboBox8.SelectedIndex
                     Case 0
-                        pump1_max_volume_selected = 1
+                        pump1_doses_per_day = 1
                     Case 1
-                        pump1_max_volume_selected = 2
+                        pump1_doses_per_day = 2
                     Case 2
-                        pump1_max_volume_selected = 4
+                        pump1_doses_per_day = 4
                     Case 3
-                        pump1_max_volume_selected = 6
+                        pump1_doses_per_day = 6
                     Case 4
-                        pump1_max_volume_selected = 12
+                        pump1_doses_per_day = 12
                     Case 5
-                        pump1_max_volume_selected = 24
+                        pump1_doses_per_day = 24
                     Case 6
-                        pump1_max_volume_selected = 5
+                        pump1_doses_per_day = 5
                     Case 7
-                        pump1_max_volume_selected = 144
+                        pump1_doses_per_day = 144
                     Case 8
-                        pump1_max_volume_selected = 11
+                        pump1_doses_per_day = 11
                 End Select
                 ' Per-pump registers are two apart. Daily count is at 160-168, amount at 150-158
                 ' and on/off at 580-588, and each slot page starts 50 addresses after the previous
                 ' one (200, 250, 300, 350, 400).
-                write("#2" & vbCr & 160 & vbCr & pump1_max_volume_selected & vbCr)
+                write("#2" & vbCr & 160 & vbCr & pump1_doses_per_day & vbCr)
                 ' convert_time_int sets int_time from the picker text. It must run before the 1674
                 ' write, which sends int_time.
                 convert_time_int(DateTimePicker8.Text)
@@ -99,7 +99,7 @@ Partial Public Class Form1
                 ' writes its page start, daily count and start time into them just before #161, so
                 ' these three writes and the #161 must stay together and in this order.
                 write("#2" & vbCr & 1670 & vbCr & 200 & vbCr) 'command for save to Doser memory
-                write("#2" & vbCr & 1672 & vbCr & pump1_max_volume_selected & vbCr) 'adjust to doser memory
+                write("#2" & vbCr & 1672 & vbCr & pump1_doses_per_day & vbCr) 'adjust to doser memory
                 write("#2" & vbCr & 1674 & vbCr & int_time & vbCr) 'adjust to doser memory
 
                 write("#161" & vbCr) 'save data to doser memory
@@ -112,7 +112,7 @@ Partial Public Class Form1
                 ' The first slot at ADI gets the start time, and each later slot is 60 minutes
                 ' after the one before, wrapping past midnight. Only counts 5, 144 and 11 write
                 ' slots here; other counts send just the settings above.
-                Select Case pump1_max_volume_selected
+                Select Case pump1_doses_per_day
                     Case 5
                         ' Reread the start time from the picker because the loop below advances
                         ' int_time in place, so each schedule must begin from a fresh value.
@@ -203,28 +203,28 @@ Partial Public Class Form1
                 ' This sends pump 2's amount scaled by 100 to register 152, before the daily count
                 ' is chosen.
                 write("#2" & vbCr & "152" & vbCr & CInt(NumericUpDown3.Value * 100) & vbCr)
-                Dim pump2_max_volume_selected As Integer
+                Dim pump2_doses_per_day As Integer
                 ' This list has no 144 entry, so index 7 here is 11, while in pump 1's list 11 is
                 ' index 8.
                 Select Case ComboBox9.SelectedIndex
                     Case 0
-                        pump2_max_volume_selected = 1
+                        pump2_doses_per_day = 1
                     Case 1
-                        pump2_max_volume_selected = 2
+                        pump2_doses_per_day = 2
                     Case 2
-                        pump2_max_volume_selected = 4
+                        pump2_doses_per_day = 4
                     Case 3
-                        pump2_max_volume_selected = 6
+                        pump2_doses_per_day = 6
                     Case 4
-                        pump2_max_volume_selected = 12
+                        pump2_doses_per_day = 12
                     Case 5
-                        pump2_max_volume_selected = 24
+                        pump2_doses_per_day = 24
                     Case 6
-                        pump2_max_volume_selected = 5
+                        pump2_doses_per_day = 5
                     Case 7
-                        pump2_max_volume_selected = 11
+                        pump2_doses_per_day = 11
                 End Select
-                write("#2" & vbCr & "162" & vbCr & pump2_max_volume_selected & vbCr)
+                write("#2" & vbCr & "162" & vbCr & pump2_doses_per_day & vbCr)
                 convert_time_int(DateTimePicker9.Text)
                 Select Case ComboBox34.SelectedIndex
                     Case 0
@@ -234,7 +234,7 @@ Partial Public Class Form1
                 End Select
 
                 write("#2" & vbCr & 1670 & vbCr & 250 & vbCr) 'command for save to Doser memory
-                write("#2" & vbCr & 1672 & vbCr & pump2_max_volume_selected & vbCr) 'adjust to doser memory
+                write("#2" & vbCr & 1672 & vbCr & pump2_doses_per_day & vbCr) 'adjust to doser memory
                 write("#2" & vbCr & 1674 & vbCr & int_time & vbCr) 'adjust to doser memory
 
                 write("#161" & vbCr) 'save data to doser memory
@@ -243,7 +243,7 @@ Partial Public Class Form1
                 'pump2 data page -> 250-298
                 ADI = 250
 
-                Select Case pump2_max_volume_selected
+                Select Case pump2_doses_per_day
                     Case 5
                         convert_time_int(DateTimePicker9.Text)
                         RichTextBox6.Text = int_time
@@ -306,26 +306,26 @@ Partial Public Class Form1
             If CheckBox38.Checked = True Then
                 'Pump3 page 300-348
                 write("#2" & vbCr & "154" & vbCr & CInt(NumericUpDown7.Value * 100) & vbCr)
-                Dim pump3_max_volume_selected As Integer
+                Dim pump3_doses_per_day As Integer
                 Select Case ComboBox10.SelectedIndex
                     Case 0
-                        pump3_max_volume_selected = 1
+                        pump3_doses_per_day = 1
                     Case 1
-                        pump3_max_volume_selected = 2
+                        pump3_doses_per_day = 2
                     Case 2
-                        pump3_max_volume_selected = 4
+                        pump3_doses_per_day = 4
                     Case 3
-                        pump3_max_volume_selected = 6
+                        pump3_doses_per_day = 6
                     Case 4
-                        pump3_max_volume_selected = 12
+                        pump3_doses_per_day = 12
                     Case 5
-                        pump3_max_volume_selected = 24
+                        pump3_doses_per_day = 24
                     Case 6
-                        pump3_max_volume_selected = 5
+                        pump3_doses_per_day = 5
                     Case 7
-                        pump3_max_volume_selected = 11
+                        pump3_doses_per_day = 11
                 End Select
-                write("#2" & vbCr & "164" & vbCr & pump3_max_volume_selected & vbCr)
+                write("#2" & vbCr & "164" & vbCr & pump3_doses_per_day & vbCr)
                 convert_time_int(DateTimePicker12.Text)
                 Select Case ComboBox35.SelectedIndex
                     Case 0
@@ -336,7 +336,7 @@ Partial Public Class Form1
 
                 ' Page start 300 matches pump 3's slot page, 300-348.
                 write("#2" & vbCr & 1670 & vbCr & 300 & vbCr) 'command for save to Doser memory
-                write("#2" & vbCr & 1672 & vbCr & pump3_max_volume_selected & vbCr) 'adjust to doser memory
+                write("#2" & vbCr & 1672 & vbCr & pump3_doses_per_day & vbCr) 'adjust to doser memory
                 write("#2" & vbCr & 1674 & vbCr & int_time & vbCr) 'adjust to doser memory
 
                 write("#161" & vbCr) 'save data to doser memory
@@ -345,7 +345,7 @@ Partial Public Class Form1
                 'pump3 data page -> 300-348
                 ADI = 300
 
-                Select Case pump3_max_volume_selected
+                Select Case pump3_doses_per_day
                     Case 5
                         convert_time_int(DateTimePicker12.Text)
                         RichTextBox6.Text = int_time
@@ -401,26 +401,26 @@ Partial Public Class Form1
             'Pump4 page 350-398
             If CheckBox39.Checked = True Then
                 write("#2" & vbCr & "156" & vbCr & CInt(NumericUpDown23.Value * 100) & vbCr)
-                Dim pump4_max_volume_selected As Integer
+                Dim pump4_doses_per_day As Integer
                 Select Case ComboBox11.SelectedIndex
                     Case 0
-                        pump4_max_volume_selected = 1
+                        pump4_doses_per_day = 1
                     Case 1
-                        pump4_max_volume_selected = 2
+                        pump4_doses_per_day = 2
                     Case 2
-                        pump4_max_volume_selected = 4
+                        pump4_doses_per_day = 4
                     Case 3
-                        pump4_max_volume_selected = 6
+                        pump4_doses_per_day = 6
                     Case 4
-                        pump4_max_volume_selected = 12
+                        pump4_doses_per_day = 12
                     Case 5
-                        pump4_max_volume_selected = 24
+                        pump4_doses_per_day = 24
                     Case 6
-                        pump4_max_volume_selected = 5
+                        pump4_doses_per_day = 5
                     Case 7
-                        pump4_max_volume_selected = 11
+                        pump4_doses_per_day = 11
                 End Select
-                write("#2" & vbCr & "166" & vbCr & pump4_max_volume_selected & vbCr)
+                write("#2" & vbCr & "166" & vbCr & pump4_doses_per_day & vbCr)
                 Select Case ComboBox36.SelectedIndex
                     Case 0
                         write("#2" & vbCr & "586" & vbCr & 1 & vbCr)
@@ -433,7 +433,7 @@ Partial Public Class Form1
                 convert_time_int(DateTimePicker13.Text)
                 ' Page start 350 matches pump 4's slot page, 350-398.
                 write("#2" & vbCr & 1670 & vbCr & 350 & vbCr) 'command for save to Doser memory
-                write("#2" & vbCr & 1672 & vbCr & pump4_max_volume_selected & vbCr) 'adjust to doser memory
+                write("#2" & vbCr & 1672 & vbCr & pump4_doses_per_day & vbCr) 'adjust to doser memory
                 write("#2" & vbCr & 1674 & vbCr & int_time & vbCr) 'adjust to doser memory
 
                 write("#161" & vbCr) 'save data to doser memory
@@ -442,7 +442,7 @@ Partial Public Class Form1
                 'pump4 data page -> 350-398
                 ADI = 350
 
-                Select Case pump4_max_volume_selected
+                Select Case pump4_doses_per_day
                     Case 5
                         convert_time_int(DateTimePicker13.Text)
                         RichTextBox6.Text = int_time
@@ -499,26 +499,26 @@ Partial Public Class Form1
             'Pump #5
             If CheckBox40.Checked = True Then
                 write("#2" & vbCr & "158" & vbCr & CInt(NumericUpDown24.Value * 100) & vbCr)
-                Dim pump5_max_volume_selected As Integer
+                Dim pump5_doses_per_day As Integer
                 Select Case ComboBox12.SelectedIndex
                     Case 0
-                        pump5_max_volume_selected = 1
+                        pump5_doses_per_day = 1
                     Case 1
-                        pump5_max_volume_selected = 2
+                        pump5_doses_per_day = 2
                     Case 2
-                        pump5_max_volume_selected = 4
+                        pump5_doses_per_day = 4
                     Case 3
-                        pump5_max_volume_selected = 6
+                        pump5_doses_per_day = 6
                     Case 4
-                        pump5_max_volume_selected = 12
+                        pump5_doses_per_day = 12
                     Case 5
-                        pump5_max_volume_selected = 24
+                        pump5_doses_per_day = 24
                     Case 6
-                        pump5_max_volume_selected = 5
+                        pump5_doses_per_day = 5
                     Case 7
-                        pump5_max_volume_selected = 11
+                        pump5_doses_per_day = 11
                 End Select
-                write("#2" & vbCr & "168" & vbCr & pump5_max_volume_selected & vbCr)
+                write("#2" & vbCr & "168" & vbCr & pump5_doses_per_day & vbCr)
 
                 Select Case ComboBox37.SelectedIndex
                     Case 0
@@ -530,7 +530,7 @@ Partial Public Class Form1
                 convert_time_int(DateTimePicker24.Text)
                 ' Page start 400 matches pump 5's slot page, 400-448.
                 write("#2" & vbCr & 1670 & vbCr & 400 & vbCr) 'command for save to Doser memory
-                write("#2" & vbCr & 1672 & vbCr & pump5_max_volume_selected & vbCr) 'adjust to doser memory
+                write("#2" & vbCr & 1672 & vbCr & pump5_doses_per_day & vbCr) 'adjust to doser memory
                 write("#2" & vbCr & 1674 & vbCr & int_time & vbCr) 'adjust to doser memory
 
                 write("#161" & vbCr) 'save data to doser memory
@@ -539,7 +539,7 @@ Partial Public Class Form1
                 'pump5 data page -> 400-448
                 ADI = 400
 
-                Select Case pump5_max_volume_selected
+                Select Case pump5_doses_per_day
                     Case 5
                         convert_time_int(DateTimePicker24.Text)
                         RichTextBox6.Text = int_time

@@ -299,7 +299,7 @@ Partial Public Class Form1
 
         ' Splits int_time into a quotient and remainder of 60. For example, 125 sends 2 to address
         ' 1040 and 5 to 1042, and Button123 reads them back in that order.
-        savval = Int(int_time \ 60)
+        savval = int_time \ 60
         savval2 = int_time Mod 60
 
         write("#2" & vbCr & "1040" & vbCr & savval & vbCr)

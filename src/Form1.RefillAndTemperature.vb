@@ -6,15 +6,15 @@ Partial Public Class Form1
 
     Private Sub Button31_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button31.Click
         On Error GoTo errorhandler
-        Dim gt As Integer
+        Dim value As Integer
 
         ' The text is converted implicitly and sent in tenths, so "21.5" becomes 215. Text that is
         ' not a number raises an error, which jumps to errorhandler, and nothing is sent.
-        gt = TextBox4.Text * 10
+        value = TextBox4.Text * 10
         ' A write is "#2", the parameter number and the value, each ended by vbCr. A read request
         ' is "#1" and the parameter number.
-        write("#2" & vbCr & 526 & vbCr & gt & vbCr) 'minimum temp lewa
-        write("#2" & vbCr & 536 & vbCr & gt & vbCr) 'minimum temp prawa
+        write("#2" & vbCr & 526 & vbCr & value & vbCr) 'minimum temp lewa
+        write("#2" & vbCr & 536 & vbCr & value & vbCr) 'minimum temp prawa
         ' Parameter 652 is always written with 0 after both sides have been set.
         write("#2" & vbCr & 652 & vbCr & 0 & vbCr)
         Exit Sub
@@ -34,11 +34,11 @@ errorhandler:
 
     Private Sub Button33_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button33.Click
         On Error GoTo errorhandler
-        Dim gt As Long
+        Dim value As Long
 
-        gt = TextBox8.Text * 10
-        write("#2" & vbCr & 528 & vbCr & gt & vbCr) 'maksymalna temp lewa
-        write("#2" & vbCr & 538 & vbCr & gt & vbCr) 'maksymalna temp prawa
+        value = TextBox8.Text * 10
+        write("#2" & vbCr & 528 & vbCr & value & vbCr) 'maksymalna temp lewa
+        write("#2" & vbCr & 538 & vbCr & value & vbCr) 'maksymalna temp prawa
         ' Parameter 652 is written with 0 after both sides, the same as in Button31.
         write("#2" & vbCr & 652 & vbCr & 0 & vbCr)
         Exit Sub
@@ -307,7 +307,7 @@ errorhandler:
     End Sub
 
     Private Sub Button58_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button58.Click
-        Dim nx1, eye1 As Integer
+        Dim timer1_on, timer2_on As Integer
         Dim lateraldays, abdomdays, scapdays, spacdays, sacrdasy As Long
         Dim lateralspan, abdomspan, scapspan, spacspan, sacrspan As TimeSpan
 
@@ -347,12 +347,12 @@ errorhandler:
 
 
 
-        ' nx1 and eye1 take whatever rx holds right after each request. Val gives 0 when rx does
+        ' timer1_on and timer2_on take whatever rx holds right after each request. Val gives 0 when rx does
         ' not start with a number.
         write("#1" & vbCr & 1100 & vbCr)
-        nx1 = Val(rx)
+        timer1_on = Val(rx)
         write("#1" & vbCr & 1102 & vbCr)
-        eye1 = Val(rx)
+        timer2_on = Val(rx)
 
         Dim scapdaynum, abdomdaynum, period, spacdaynum, result As Integer
         Dim A As Object
@@ -390,8 +390,8 @@ errorhandler:
             write("#2" & vbCr & 2208 & vbCr & result & vbCr)
         End If
 
-        ' A is an Object, so the division keeps fractions. With eye1 - nx1 = 120, A becomes 2.
-        A = eye1 - nx1
+        ' A is an Object, so the division keeps fractions. With timer2_on - timer1_on = 120, A becomes 2.
+        A = timer2_on - timer1_on
         A = A / 60 'mam ilosc godzin miedzy ostatnim porodem a biezacym czasem
 
         Dim ln2, ab2, sc2, spac2, sac2 As Integer
